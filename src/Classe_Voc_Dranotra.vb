@@ -48,7 +48,7 @@ Public Class Classe_Voc_Dranotra
     ' Procédures génériques
 
     ' Permet le paramétrage d'un bouton
-    Public Sub InitBouton(ByRef Bouton_Ref As Button, ByVal vIcone As Short, ByVal vCaption As Short, ByVal vInfoBulle As Short)
+    Public Sub InitBouton(ByRef Bouton_Ref As Button, ByVal vIcone As Short, Optional ByVal vCaption As Short = 0, Optional ByVal vInfoBulle As Short = 0)
         'Déclaration des variables
         On Error Resume Next
         ' Errors are skipped statement by statement, so a missing icon still leaves the cursor,

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.Net.Mail
-Imports Melnotra_ObjImpression64
+Imports Avetech_ObjImpression64
 Friend Class FrmCreaRelance
 	Inherits System.Windows.Forms.Form
 	Public strP_DHRelance As String

@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Imports System.Math
 Imports System.IO
 Imports C1.Win.C1FlexGrid
-Imports Melnotra_ObjImpression64.classe_ObjImpression
+Imports Avetech_ObjImpression64
 Imports System.Globalization
 Imports Microsoft.Win32
 

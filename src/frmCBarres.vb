@@ -4,7 +4,7 @@ Option Explicit On
 Imports System.Drawing.Printing
 Imports System.Drawing.Text
 Imports System.Drawing.Drawing2D
-Imports ObjImpression64 = Avetech.ObjImpression6
+Imports Avetech_ObjImpression64
 Imports System.Windows.Forms
 Imports System.Data
 
