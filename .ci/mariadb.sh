@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# MariaDB server for Dranotra, standing in for its Oracle server: data in .run/mariadb, listening on 127.0.0.1:3306.
+# MariaDB server for Dranotra, standing in for its Oracle server: data in .run/mariadb, listening on 127.0.0.1:3306 (or $DRANOTRA_DB_PORT).
 #   start : (idempotent) creates the data folder, starts the server, creates the user dranotra / dranotra and its
 #           database dranotra (an Oracle user owns its schema) and loads db/*.sql when the database is new.
 #   reset : drops the database dranotra and loads it again from db/*.sql (the tests call it before each class).
@@ -30,7 +30,7 @@ case "${1:-}" in
       # NO_BACKSLASH_ESCAPES: a backslash in the program's string literals is a plain character (Windows paths).
       # The innodb settings trade durability for speed (a test server).
       setsid mariadbd --no-defaults --user=root --datadir="$data" --socket="$sock" --pid-file="$pid" \
-        --bind-address=127.0.0.1 --port=3306 --skip-name-resolve --log-error="$run/mariadb.err" \
+        --bind-address=127.0.0.1 --port="${DRANOTRA_DB_PORT:-3306}" --skip-name-resolve --log-error="$run/mariadb.err" \
         --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci \
         --sql-mode=STRICT_TRANS_TABLES,ERROR_FOR_DIVISION_BY_ZERO,NO_AUTO_CREATE_USER,NO_ENGINE_SUBSTITUTION,NO_BACKSLASH_ESCAPES \
         --innodb-flush-log-at-trx-commit=2 --innodb-doublewrite=0 --innodb-file-per-table=0 \
