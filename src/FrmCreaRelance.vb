@@ -122,7 +122,8 @@ Friend Class FrmCreaRelance
      strObjMessagerie = strObjMessagerie & ObjImpression.StructMessagerie.PhraseSujet & TxtRel2.Text & ObjImpression.StructMessagerie.PhraseCorps & TxtRel3.Text
      Try
 
-       System.Diagnostics.Process.Start(strObjMessagerie)
+       ' Mono's shell execute never hands a link on (its fall-back to xdg-open gives up), so xdg-open gets it quoted.
+       System.Diagnostics.Process.Start("xdg-open", """" & strObjMessagerie.Replace("\", "\\").Replace("""", "\""") & """")
 
        Return True
      Catch ex As Exception

@@ -281,7 +281,7 @@ Friend Class FrmPrincipale
                         If IsDBNull(T_Connexion.Tables(0).Rows(0).Item(12)) = False Then
                             MaStructMessagerie.PhraseCC = T_Connexion.Tables(0).Rows(0).Item(12)
                         End If
-                        If IsDBNull(T_Connexion.Tables(0).Rows(0).Item(14)) = False Then
+                        If IsDBNull(T_Connexion.Tables(0).Rows(0).Item(15)) = False Then
                             MaStructMessagerie.Separ = T_Connexion.Tables(0).Rows(0).Item(15)
                         End If
                     Case 3 ' Lotus Note
