@@ -139,7 +139,11 @@ Friend Class FrmDArboElem
 					Else
 						Call ExecuteSQL("delete from magasins where idmag=" & FcStr(ExtCodeNiv1(NodeEnCours)))
 					End If
-					TRVDArbo.Nodes.Remove(NodeEnCours)
+					' The next, previous or parent node becomes current before the node leaves its own
+					' collection; removing the selected node does not reliably move the selection.
+					Dim NodeSuppr As System.Windows.Forms.TreeNode = NodeEnCours
+					TRVDArbo.SelectedNode = If(NodeSuppr.NextNode, If(NodeSuppr.PrevNode, NodeSuppr.Parent))
+					NodeSuppr.Remove()
 					On Error Resume Next
 					If TRVDArbo.GetNodeCount(True) > 0 Then
 						TRVDArbo.SelectedNode = NodeEnCours
@@ -152,7 +156,8 @@ Friend Class FrmDArboElem
 			Case 8
 				' The caller gets a valid result only when a confirmable selection is shown.
 				RetourValide = FraChoix.Visible
-				Me.Hide()
+				' Closed, not hidden: a hidden modal form leaves the other windows disabled.
+				Me.Close()
 		End Select
 		Exit Sub
 WRITE_EXCEPTION:
@@ -236,8 +241,9 @@ WRITE_EXCEPTION:
 					NodeEnCours = TRVDArbo.Nodes.Add("K1" & TxtDElem0.Text, TxtDElem0.Text, 1, 1)
 				Else
 					' The first warehouse rebuilds the tree from the database so the empty-tree
-					' state is cleared.
+					' state is cleared, then becomes the current node.
 					Call CreationRecord()
+					NodeEnCours = TRVDArbo.Nodes(0)
 				End If
 			Else
 				Call ExecuteSQL("update magasins set idmag=" & FcStr(TxtDElem0.Text) & " where idmag=" & FcStr(ExtCodeNiv1(NodeEnCours)))
