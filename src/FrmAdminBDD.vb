@@ -74,6 +74,15 @@ Partial Friend Class FrmAdminBDD
 
     Private Sub CmdVA0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA0.Click
         FraMenu0.Enabled = False
+        ' The typed values become the globals and Dranotra.ini is rewritten, so the next start
+        ' uses them.
+        vgNomBdD = TxtBdd0.Text
+        If Not (TypeBaseDeDonnees = 0 Or TypeBaseDeDonnees = -1 Or TypeBaseDeDonnees = 4) Then
+            vgNomServeur = TxtBdd1.Text
+            vgUserBdD = TxtBdd2.Text
+            vgPasswBdD = TxtBdd3.Text
+        End If
+        Call MiseAjourFichierIni()
         Call AfficherValeurs()
         CmdVA0.Visible = False
         CmdVA1.Visible = False

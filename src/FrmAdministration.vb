@@ -39,10 +39,11 @@ Friend Class FrmAdministration
 
 	Private Sub LstvAdmin_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstvAdmin.DoubleClick
 
-		' The keys A0 to A6 are set in the Load handler and must match these cases. A0 has no
-		' action, so its entry opens nothing.
+		' The keys A0 to A6 are set in the Load handler and must match these cases.
 		Select Case LstvAdmin.FocusedItem.Name
 			Case Is = "A0"
+				Dim Frm As New FrmAdminBDD
+				Call Frm.ShowDialog()
 
 			Case Is = "A1"
 				' ShowDialog blocks until the tool closes, and each double-click creates a fresh
