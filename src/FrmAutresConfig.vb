@@ -27,6 +27,8 @@ Friend Class FrmAutresConfig
         If Not IsDBNull(dS1.Tables(0).Rows(0).Item(1)) Then
             If dS1.Tables(0).Rows(0).Item(1) = 1 Then
                 ChkCodesBarres.CheckState = CheckState.Checked
+            Else
+                ChkCodesBarres.CheckState = CheckState.Unchecked
             End If
         End If
         dS1.Dispose()
