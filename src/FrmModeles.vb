@@ -156,7 +156,7 @@ Friend Class FrmModeles
                 ' The parent is captured before removal so it can be selected afterwards, which
                 ' clears the fields.
                 Dim nudNode As System.Windows.Forms.TreeNode = TrvModImp.SelectedNode.Parent
-                TrvModImp.Nodes.Remove(TrvModImp.SelectedNode)
+                nudNode.Nodes.Remove(TrvModImp.SelectedNode)
                 TrvModImp.SelectedNode = nudNode
                 MajChampsModImp()
             End If
