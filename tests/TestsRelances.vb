@@ -70,11 +70,11 @@ Public Class TestsRelances
         Return texte
     End Function
 
-    ' Le message arrivé dans le dossier dont l'objet est sujet (en-têtes décodés, corps sous "Body"), attendu 15 s au plus
+    ' Le message arrivé dans le dossier dont l'objet est sujet (en-têtes décodés, corps sous "Body"), attendu 15 s au plus ; un .tmp est encore en écriture
     Private Shared Function Arrive(dossier As String, sujet As String) As Dictionary(Of String, String)
         Dim limite As Date = Now.AddSeconds(15)
         Do
-            For Each f As String In If(Directory.Exists(dossier), Directory.GetFiles(dossier), {})
+            For Each f As String In If(Directory.Exists(dossier), Directory.GetFiles(dossier), {}).Where(Function(n) Not n.EndsWith(".tmp"))
                 Dim m As Dictionary(Of String, String) = LireMessage(File.ReadAllText(f))
                 If m.ContainsKey("Subject") AndAlso m("Subject") = sujet Then Return m
             Next
