@@ -257,7 +257,7 @@ Friend Class FrmEmprunteurs
     End Sub
 
     Private Sub C1FGDesti_DoubleClick(sender As Object, e As EventArgs) Handles C1FGDesti.DoubleClick
-        If C1FGDesti.Row > 0 Then _TlbMenuElements_Button2.PerformClick
+        If C1FGDesti.Row > 0 Then _TlbMenuElements_Button5.PerformClick
     End Sub
 
     Private Sub C1FGDesti_KeyUp(sender As Object, e As KeyEventArgs) Handles C1FGDesti.KeyUp
