@@ -83,9 +83,9 @@ Friend Class FrmChercheEmprunteur
         Else
             RetourValide = False
         End If
-        ' Hides instead of closing, so the caller can still read RetourValide and vgIdElem_Info
-        ' from this instance after the dialog returns.
-        Me.Hide()
+        ' Close ends the dialog without disposing it, and gives back the forms that ShowDialog
+        ' disabled (Hide leaves them disabled under Mono).
+        Me.Close()
 
     End Sub
 
@@ -126,7 +126,7 @@ Friend Class FrmChercheEmprunteur
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub C1FGDesti_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1FGDesti.DoubleClick

@@ -127,6 +127,7 @@ Friend Class FrmRechEmpr
         ' RetourValide here holds the search form's result, not this form's.
         If RetourValide Then
             IRow = C1FGEquip.FindRow(vgIdElem_Info, 0, 0, True)
+            If IRow > 0 Then C1FGEquip.Row = IRow : C1FGEquip.ShowCell(IRow, 0)
             RdbChoix0.Checked = True
         End If
     End Sub
