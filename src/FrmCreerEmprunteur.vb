@@ -71,5 +71,12 @@ Partial Public Class FrmCreerEmprunteur
             Obj_Res_Dranotra.Message(26, "")
         End Try
     End Sub
+    Private Sub CmdFicEq0_Click(sender As Object, e As EventArgs) Handles CmdFicEq0.Click
+        '++ Photo choisie comme dans FrmEmprunteurs
+        Using Dlg As New OpenFileDialog With {.FileName = TxtEmpr9.Text, .Title = LireChaine(58), .Filter = LireChaine(59)}
+            If Dlg.ShowDialog() = DialogResult.OK Then TxtEmpr9.Text = Dlg.FileName
+        End Using
+        System.IO.Directory.SetCurrentDirectory(RepertoireApplication)
+    End Sub
 
 End Class
