@@ -991,10 +991,10 @@ L0:
         OuvrirDataSet("select dd_pr,dnum_pr from configuration", ds)
 
         If ds.Tables(0).Rows(0).Item(0) < Today Then
-            ComposeNum = "PR " & String.Format(Today, "dd/MM/yy") & "-" & 1
+            ComposeNum = "PR " & Format(Today, "dd/MM/yy") & "-" & 1
             ExecuteSQL("update configuration set dd_pr=" & FcDate(1, Today) & ",dnum_pr=1")
         Else
-            ComposeNum = "PR " & String.Format(ds.Tables(0).Rows(0).Item(0), "dd/MM/yy") & "-" & ds.Tables(0).Rows(0).Item(1) + 1
+            ComposeNum = "PR " & Format(ds.Tables(0).Rows(0).Item(0), "dd/MM/yy") & "-" & ds.Tables(0).Rows(0).Item(1) + 1
             ExecuteSQL("update configuration set dnum_pr=dnum_pr + 1")
         End If
 

@@ -12,7 +12,7 @@ Friend Class FrmCherchePiece
 		Else
 			RetourValide = False
 		End If
-		Me.Hide()
+		Me.Close()
 	End Sub
 
 	Private Sub FrmCherchePiece_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -142,7 +142,7 @@ Friend Class FrmCherchePiece
 
     Private Sub CmdVA1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub C1FGPieces_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles C1FGPieces.DoubleClick

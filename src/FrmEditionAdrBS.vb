@@ -16,8 +16,8 @@ Friend Class FrmEditionAdrBS
         If IsDate(TxtLigne1.Text) = True Then
 
             If vgActionLignePret = 0 Then
-                ' Today is accepted, but a future date is refused and the dialog stays open.
-                If CDate(TxtLigne1.Text) > Today Then
+                ' Now (the default) is accepted, but a future date is refused and the dialog stays open.
+                If CDate(TxtLigne1.Text) > Now Then
                     Call Obj_Res_Dranotra.Message(239, "")
                     Exit Sub
                 End If
@@ -39,7 +39,7 @@ Friend Class FrmEditionAdrBS
                 If TxtLigne1.Text <> TxtLigne1.Tag Then
                     If CDate(TxtLigne1.Text) > CDate(TxtLigne1.Tag) Then
                         Call ExecuteSQL("update lignes_prets set dd_pr_reel=" & FcDate(2, TxtLigne1.Text) & " where num_pr=" & FcStr(vgNumPret) & " and nl_pr=" & CStr(vgNLPret))
-                        Call ExecuteSQL("update prets set dd_pr_reel=" & FcDate(2, TxtLigne1.Text) & " where num_pr=" & FcStr(vgNumPret))
+                        Call ExecuteSQL("update prets set ddprreel=" & FcDate(2, TxtLigne1.Text) & " where num_pr=" & FcStr(vgNumPret))
                     End If
                 End If
             End If

@@ -105,6 +105,7 @@ Friend Class FrmMvtsRapides
 		
 		If TxtSortie2.Text <> "" Then
 			If Not AjoutNS Then Exit Sub
+			TxtSortie2.Text = ""
 		Else
 			If Not IsDate(TxtDHRetourPrev.Text) Then
                 Obj_Res_Dranotra.Message(26)

@@ -101,8 +101,9 @@ Friend Class FrmRechEmpr
             Obj_Res_Dranotra.Message(195)
             Exit Sub
         End If
-        ' Hide rather than Close keeps the form and its choices readable by the caller.
-        Me.Hide()
+        ' Close ends the dialog without disposing it, and gives back the forms that ShowDialog
+        ' disabled (Hide leaves them disabled under Mono).
+        Me.Close()
     End Sub
 	
 	Private Function EquipUtilisable() As Boolean
@@ -142,7 +143,7 @@ Friend Class FrmRechEmpr
 
     Private Sub CmdVA1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub C1FGEquip_SelChange(ByVal sender As Object, ByVal e As EventArgs) Handles C1FGEquip.SelChange

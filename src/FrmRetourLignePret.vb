@@ -26,9 +26,9 @@ Partial Class FrmRetourLignePret
         Else
             RetourValide = True
         End If
-        ' Hiding rather than closing keeps the instance, so the caller can still read the flags
-        ' and fields.
-        Me.Hide()
+        ' Close ends the dialog without disposing it, and gives back the forms that ShowDialog
+        ' disabled (Hide leaves them disabled under Mono).
+        Me.Close()
 
     End Sub
 
@@ -49,7 +49,7 @@ Partial Class FrmRetourLignePret
         ' Both flags cleared means plain cancellation.
         boolDestructionEnCours = False
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub cmdDetruire_Click(sender As Object, e As EventArgs) Handles cmdDetruire.Click
@@ -61,7 +61,7 @@ Partial Class FrmRetourLignePret
         ' instead of recording a return.
         RetourValide = False
         boolDestructionEnCours = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
 End Class

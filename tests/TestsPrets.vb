@@ -1,0 +1,339 @@
+' Prêts : gestion (FrmGestionPrets), lignes, départs, retours, planning et mouvements rapides, sur la base réelle
+Imports System.Reflection
+
+Public Class TestsPrets
+    Implements IClassFixture(Of BaseNeuve)
+
+    Private ReadOnly Principale As FrmPrincipale = Connecter()
+
+    Public Sub New()
+        If Lire("select count(*) from pieces") = 0 Then
+            ExecuteSQL("insert into emprunteurs values('DUPONT','Jean Dupont',null,1,null,null,null,null,null,null,0,'E0001')")
+            ExecuteSQL("insert into emprunteurs values('MARTIN','Paul Martin',null,1,null,null,null,null,null,null,0,'E0002')")
+            For i As Integer = 10 To 40
+                ExecuteSQL("insert into pieces values('P" & i & "',null,null,null,null,null,'Pièce " & i & "','000" & i & "',null,null,0,null,null)")
+            Next
+        End If
+    End Sub
+
+    Private Shared Function Lire(ByVal requete As String) As Object
+        Dim ds As DataSet = Nothing
+        OuvrirDataSet(requete, ds)
+        Return ds.Tables(0).Rows(0).Item(0)
+    End Function
+
+    Private Shared Sub Ecran(ByVal nom As String)
+        Application.DoEvents()
+        Process.Start("import", "-window root /tmp/" & nom & ".png").WaitForExit()
+    End Sub
+
+    ''' <summary>Prêt écrit comme FrmCreaPret l'écrit, ses lignes prévues (état 0) ou sorties (état 1, pièces dehors).</summary>
+    Private Shared Sub PretEnBase(ByVal num As String, ByVal empr As String, ByVal debut As Date, ByVal fin As Date, ByVal etat As Integer, ParamArray pieces() As String)
+        ExecuteSQL("insert into prets values(" & FcStr(num) & "," & FcStr(empr) & ",null,null," & FcDate(2, Now) & "," & FcDate(2, debut) & "," & FcDate(2, fin) & "," & If(etat = 1, FcDate(2, debut), "null") & ",null," & etat & ",0)")
+        For i As Integer = 0 To pieces.Length - 1
+            ExecuteSQL("insert into lignes_prets values(" & FcStr(num) & "," & (i + 1) & "," & FcStr(pieces(i)) & "," & etat & "," & FcDate(2, debut) & "," & If(etat = 1, FcDate(2, debut), "null") & "," & FcDate(2, fin) & ",null,null,null)")
+            ExecuteSQL("update pieces set etatsys=" & etat & " where id_piece=" & FcStr(pieces(i)))
+        Next
+    End Sub
+
+    Private Function Gestion(Optional ByVal pret As String = "") As FrmGestionPrets
+        Principale.TSBPrets.PerformClick()
+        Application.DoEvents()
+        Dim g As FrmGestionPrets = Application.OpenForms.OfType(Of FrmGestionPrets)().Last()
+        If pret <> "" Then
+            g.C1FGPrets.Row = g.C1FGPrets.FindRow(pret, 1, 4, False, True, False)
+            Evenement(g.C1FGPrets, "OnClick", EventArgs.Empty)
+        End If
+        Return g
+    End Function
+
+    ''' <summary>Ce que fait la souris sur un contrôle (clic, double clic, bouton enfoncé hors des cellules).</summary>
+    Private Shared Sub Evenement(ByVal c As Control, ByVal nom As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Code lu par la douchette : le texte puis Entrée.</summary>
+    Private Shared Sub Scanner(ByVal champ As TextBox, ByVal code As String)
+        champ.Text = code
+        Evenement(champ, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    ''' <summary>Ajoute la pièce au prêt ouvert, sortie tout de suite ou prévue.</summary>
+    Private Shared Sub Ajouter(ByVal s As FrmSortiePiecesPret, ByVal piece As String, ByVal sortir As Boolean)
+        s.ChkSortir.Checked = sortir
+        s.C1FGGene.Row = s.C1FGGene.FindRow(piece, 1, 0, False, True, False)
+        s.__TlbFonctions_1_Button1.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Nouveau_pret_avec_une_ligne_sortie_et_une_prevue()
+        Dim g As FrmGestionPrets = Gestion()
+        Dim numero As String = ""
+        Dim lignes As Integer
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     numero = c.TxtMoDop0.Text
+                                     c.TextDropList_Empr.Text = "DUPONT"
+                                     c.TextDropList_Empr.Focus()
+                                     c.txtDateRetDem.Focus()
+                                     c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(7))
+                                     Repondre(Of FrmSortiePiecesPret)(Sub(s)
+                                                                          Ajouter(s, "P10", True)
+                                                                          Ajouter(s, "P11", False)
+                                                                          lignes = s.C1FGSorties.Rows.Count - 1
+                                                                          Ecran("sortiepieces")
+                                                                          Repondre(Of FrmDialogueRes)(Sub(d) d.cmdNon.PerformClick())
+                                                                          s._TlbLignes_Button1.PerformClick()
+                                                                      End Sub)
+                                     c.CmdVa0.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button1.PerformClick()
+        Assert.Matches("^PR " & Today.ToString("dd/MM/yy") & "-\d+$", numero)
+        Assert.Equal(2, lignes)
+        Assert.Equal(1S, LireEtatPret(numero))
+        Assert.Equal("DUPONT", Lire("select id_empr from prets where num_pr='" & numero & "'"))
+        Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P10'"))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P11'"))
+        Assert.Equal(1L, Lire("select count(*) from mvts_pieces where id_piece='P10' and typemvt=1"))
+        Dim r As Integer = g.C1FGPrets.FindRow(numero, 1, 4, False, True, False)
+        Assert.Equal(LireChaine(159), g.C1FGPrets(r, 3))
+        Ecran("gestion")
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Modifier_un_pret_et_refuser_une_piece_deja_prevue()
+        PretEnBase("PM-A", "MARTIN", Today.AddDays(9), Today.AddDays(12), 0, "P13")
+        PretEnBase("PM-B", "DUPONT", Today.AddDays(10), Today.AddDays(11), 0, "P12")
+        Dim g As FrmGestionPrets = Gestion("PM-B")
+        Dim question As String = ""
+        Dim lignes As Integer
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     c.TxtMoDop3.Text = "Tournage"
+                                     c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(14))
+                                     Repondre(Of FrmSortiePiecesPret)(Sub(s)
+                                                                          Ajouter(s, "P14", False)
+                                                                          Repondre(Of FrmDialogueRes)(Sub(d)
+                                                                                                          question = d.lblTexte.Text
+                                                                                                          d.cmdNon.PerformClick()
+                                                                                                      End Sub)
+                                                                          Ajouter(s, "P13", False)
+                                                                          lignes = s.C1FGSorties.Rows.Count - 1
+                                                                          s._TlbLignes_Button1.PerformClick()
+                                                                      End Sub)
+                                     c.CmdVa0.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button3.PerformClick()
+        Assert.Equal(LireChaine(379) & " : PM-A", question)
+        Assert.Equal(2, lignes)
+        Assert.Equal("Tournage", Lire("select objet from prets where num_pr='PM-B'"))
+        Assert.Equal(Today.AddDays(14), Lire("select dr_pr_dem from lignes_prets where num_pr='PM-B' and nl_pr=1"))
+        Dim r As Integer = g.C1FGPrets.FindRow("PM-B", 1, 4, False, True, False)
+        Assert.Equal("Tournage", g.C1FGPrets(r, 9))
+        Assert.Equal(2, g.C1FGLignes.Rows.Count - 1)
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Supprimer_un_pret_prevu_mais_pas_un_pret_sorti()
+        PretEnBase("PS-A", "MARTIN", Today.AddDays(3), Today.AddDays(4), 0, "P15", "P16")
+        PretEnBase("PS-B", "MARTIN", Today, Today.AddDays(4), 1, "P17")
+        Dim g As FrmGestionPrets = Gestion("PS-A")
+        Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+        g.TlbPrets_Button5.PerformClick()
+        Assert.Equal(0L, Lire("select count(*) from prets where num_pr='PS-A'"))
+        Assert.Equal(0L, Lire("select count(*) from lignes_prets where num_pr='PS-A'"))
+        Assert.Equal(-1, g.C1FGPrets.FindRow("PS-A", 1, 4, False, True, False))
+        g.C1FGPrets.Row = g.C1FGPrets.FindRow("PS-B", 1, 4, False, True, False)
+        Dim lu = MessageSuivant()
+        g.TlbPrets_Button5.PerformClick()
+        Assert.Equal(LireChaine(189), lu())
+        Assert.Equal(1L, Lire("select count(*) from prets where num_pr='PS-B'"))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Tout_sortir_demande_pour_une_piece_prevue_ailleurs()
+        PretEnBase("PT-A", "MARTIN", Today.AddDays(1), Today.AddDays(5), 0, "P19")
+        PretEnBase("PT-B", "DUPONT", Today, Today.AddDays(3), 0, "P18", "P19")
+        Dim g As FrmGestionPrets = Gestion("PT-B")
+        Dim question As String = ""
+        Dim lu As Func(Of String) = Nothing
+        Repondre(Of FrmDialogueRes)(Sub(d)
+                                        Repondre(Of FrmDialogueRes)(Sub(d2)
+                                                                        question = d2.lblTexte.Text
+                                                                        lu = MessageSuivant()
+                                                                        d2.cmdNon.PerformClick()
+                                                                    End Sub)
+                                        d.cmdOui.PerformClick()
+                                    End Sub)
+        g.TlbPrets_Button7.PerformClick()
+        Assert.Equal(LireChaine(379) & " : PT-A", question)
+        Assert.Equal(LireChaine(340), lu())
+        Assert.Equal(1S, LireEtatPret("PT-B"))
+        Assert.Equal(1S, Lire("select etat from lignes_prets where num_pr='PT-B' and nl_pr=1"))
+        Assert.Equal(0S, Lire("select etat from lignes_prets where num_pr='PT-B' and nl_pr=2"))
+        Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P18'"))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P19'"))
+        Assert.Equal(1L, Lire("select count(*) from mvts_pieces where numpr='PT-B' and typemvt=1"))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Une_ligne_sa_sortie_et_la_correction_de_sa_date()
+        PretEnBase("PL-A", "DUPONT", Today, Today.AddDays(2), 0, "P20")
+        Dim g As FrmGestionPrets = Gestion("PL-A")
+        Dim corrige As Date = Now.AddHours(1)
+        Dim etiquette As String = ""
+        Repondre(Of FrmCreaSortiePret)(Sub(f)
+                                           Repondre(Of FrmEditionAdrBS)(Sub(e) e.CmdVa0.PerformClick())
+                                           f._TlbFonctions_Button1.PerformClick()
+                                           Repondre(Of FrmEditionAdrBS)(Sub(e)
+                                                                            e.TxtLigne1.Text = AfficheDate(1, corrige)
+                                                                            e.CmdVa0.PerformClick()
+                                                                        End Sub)
+                                           f._TlbFonctions_Button3.PerformClick()
+                                           etiquette = f.LblSortie.Text
+                                           f.TxtAdrBS7.Text = "Rayure côté gauche"
+                                           f.CmdVa0.PerformClick()
+                                       End Sub)
+        g.C1FGLignes.Row = 1
+        g._TlbFonctions_Button1.PerformClick()
+        Dim jour As Date = CDate(AfficheDate(1, corrige))
+        Assert.Equal(1S, LireEtatPret("PL-A"))
+        Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P20'"))
+        Assert.Equal(jour, Lire("select dd_pr_reel from lignes_prets where num_pr='PL-A'"))
+        Assert.Equal(jour, Lire("select ddprreel from prets where num_pr='PL-A'"))
+        Assert.Equal("Rayure côté gauche", Lire("select comdep from lignes_prets where num_pr='PL-A'"))
+        Assert.Equal(LireChaine(159), g.C1FGLignes(1, 3))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Retours_cochees_une_ligne_une_destruction_puis_toutes()
+        PretEnBase("PR-A", "MARTIN", Today.AddDays(-2), Today.AddDays(2), 1, "P21", "P22", "P23", "P24")
+        Dim g As FrmGestionPrets = Gestion("PR-A")
+        Dim retour As Date = CDate(AfficheDate(1, Now.AddHours(-3)))
+        Dim etats As New List(Of String)
+        Repondre(Of FrmRetourPret)(Sub(r)
+                                       r.C1FGLignes(1, 0) = True
+                                       Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+                                       r._TlbFonctions_Button2.PerformClick()
+                                       r.C1FGLignes.Row = 2
+                                       Repondre(Of FrmRetourLignePret)(Sub(l)
+                                                                           l.TxtPieces6.Text = AfficheDate(1, retour)
+                                                                           l.TxtPieces7.Text = "Rendu sale"
+                                                                           l.CmdVA0.PerformClick()
+                                                                       End Sub)
+                                       r._TlbFonctions_Button3.PerformClick()
+                                       r.C1FGLignes.Row = 3
+                                       Repondre(Of FrmRetourLignePret)(Sub(l)
+                                                                           l.TxtPieces7.Text = "Cassé"
+                                                                           Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+                                                                           l.cmdDetruire.PerformClick()
+                                                                       End Sub)
+                                       r._TlbFonctions_Button3.PerformClick()
+                                       For i As Integer = 1 To 4
+                                           etats.Add(r.C1FGLignes(i, 2))
+                                       Next
+                                       Ecran("retours")
+                                       r._TlbRetours_Button1.PerformClick()
+                                   End Sub)
+        g.TlbPrets_Button9.PerformClick()
+        Assert.Equal({LireChaine(175), LireChaine(175), LireChaine(101), LireChaine(159)}, etats)
+        Assert.Equal(1S, LireEtatPret("PR-A"))
+        Assert.Equal(retour, Lire("select dr_pr_reel from lignes_prets where num_pr='PR-A' and nl_pr=2"))
+        Assert.Equal("Rendu sale", Lire("select comret from lignes_prets where num_pr='PR-A' and nl_pr=2"))
+        Assert.Equal(-1S, Lire("select etatsys from pieces where id_piece='P23'"))
+        Assert.Equal(1L, Lire("select count(*) from mvts_pieces where numpr='PR-A' and typemvt=20"))
+
+        g.C1FGPrets.Row = g.C1FGPrets.FindRow("PR-A", 1, 4, False, True, False)
+        Repondre(Of FrmRetourPret)(Sub(r)
+                                       Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+                                       r._TlbFonctions_Button1.PerformClick()
+                                       r._TlbRetours_Button1.PerformClick()
+                                   End Sub)
+        g.TlbPrets_Button9.PerformClick()
+        Assert.Equal(2S, LireEtatPret("PR-A"))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P24'"))
+        Assert.Equal(3L, Lire("select count(*) from mvts_pieces where numpr='PR-A' and typemvt=2"))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Planning_des_prets_et_menus()
+        PretEnBase("PP-A", "DUPONT", Today.AddDays(1), Today.AddDays(3), 0, "P25")
+        PretEnBase("PP-B", "MARTIN", Today, Today.AddDays(5), 1, "P26", "P27")
+        Dim g As FrmGestionPrets = Gestion()
+        g.TlbPrets_Button14.PerformClick()
+        Application.DoEvents()
+        Dim p As frmPlanning = Application.OpenForms.OfType(Of frmPlanning)().Last()
+        Ecran("planning")
+        Dim r As Integer = p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False)
+        Assert.True(r > 1)
+        p.C1FGPrets.Row = r
+        Evenement(p.C1FGPrets, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, -1, -1, 0))
+        Assert.Equal("PP-A", vgPret_Info)
+        Assert.Equal("DUPONT", vgIdElem_Info)
+        Assert.Same(vgMenuPretComplet, p.ContextMenuStrip)
+        Dim lignes As Integer
+        Repondre(Of FrmInfoPret)(Sub(f)
+                                     lignes = f.C1FGLignes.Rows.Count - 1
+                                     f.ToolStripButton1.PerformClick()
+                                 End Sub)
+        Principale.MnuBSF3.PerformClick()
+        Assert.Equal(1, lignes)
+        p.Close()
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Mouvements_rapides_sortie_et_retours_par_codes_barres()
+        Dim lu As Func(Of String) = Nothing
+        Dim retourPrevu As String = ""
+        Repondre(Of FrmMvtsRapides)(Sub(m)
+                                        m.TxtSortie0.Text = "E0002"
+                                        m.TxtSortie0.Focus()
+                                        m.TxtSortie2.Focus()
+                                        Scanner(m.TxtSortie2, "00030")
+                                        lu = MessageSuivant()
+                                        Scanner(m.TxtSortie2, "99999")
+                                        m.cmdEffacer.PerformClick()
+                                        m.cmdJplus.PerformClick()
+                                        retourPrevu = m.TxtDHRetourPrev.Text
+                                        m.TxtSortie2.Text = "00031"
+                                        m.CmdVA0.PerformClick()
+                                        m.CmdVA0.PerformClick()
+                                        Ecran("rapides")
+                                        m._TlbLignes_Button1.PerformClick()
+                                    End Sub)
+        Principale.cmdSorties.PerformClick()
+        Assert.Equal(LireChaine(106), lu())
+        Dim numero As String = Lire("select num_pr from lignes_prets where id_piece='P30'")
+        Assert.Equal("MARTIN", Lire("select id_empr from prets where num_pr='" & numero & "'"))
+        Assert.Equal(1S, LireEtatPret(numero))
+        Assert.Equal(CDate(retourPrevu), Lire("select drprdem from prets where num_pr='" & numero & "'"))
+        Assert.Equal(2L, Lire("select count(*) from lignes_prets where num_pr='" & numero & "' and etat=1"))
+        Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P31'"))
+
+        Repondre(Of FrmMvtsRapides)(Sub(m)
+                                        Scanner(m.TxtRetour0, "00030")
+                                        m.CmdVA2.PerformClick()
+                                        m._TlbLignes_Button1.PerformClick()
+                                    End Sub)
+        Principale.cmdRetours.PerformClick()
+        Assert.Equal(1S, LireEtatPret(numero))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P30'"))
+        Dim g As FrmGestionPrets = Gestion()
+        Repondre(Of FrmMvtsRapides)(Sub(m)
+                                        m.TabCMvt.SelectedIndex = 1
+                                        m.TxtRetour0.Text = "00031"
+                                        m.CmdVA2.PerformClick()
+                                        m._TlbLignes_Button1.PerformClick()
+                                    End Sub)
+        g.TlbPrets_Button13.PerformClick()
+        Assert.Equal(2S, LireEtatPret(numero))
+        Assert.Equal(2L, Lire("select count(*) from mvts_pieces where numpr='" & numero & "' and typemvt=2"))
+        g.Close()
+    End Sub
+
+End Class
