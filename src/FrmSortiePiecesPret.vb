@@ -76,7 +76,7 @@ Friend Class FrmSortiePiecesPret
         C1FGSorties.Cols(0).Caption = LireChaine(205)
         C1FGSorties.Cols(1).Caption = LireChaine(28)
         C1FGSorties.Cols(2).Caption = LireChaine(29)
-        C1FGSorties.Cols(3).Caption = LireChaine(127)
+        C1FGSorties.Cols(3).Caption = LireChaine(33)
         C1FGSorties.Cols(4).Caption = LireChaine(127)
         C1FGSorties.Cols(5).Caption = LireChaine(192)
         C1FGSorties.Cols(6).Caption = LireChaine(128)

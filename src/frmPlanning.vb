@@ -108,7 +108,7 @@ Friend Class frmPlanning
          C1FGPrets.Cols.Fixed = 2
          Try
             'Lire la date min et max
-            OuvrirDataSet("select min(dd_pr_dem),min(dd_pr_reel),max(dr_pr_dem),max(dr_pr_reel) from lignes_prets,prets,emprunteurs where lignes_prets.num_pr=prets.num_pr and prets.id_empr=emprunteurs.id_empr and dcrea_pr>=" & strNouvReq, oDataSet)
+            OuvrirDataSet("select min(ddprdem),min(ddprreel),max(drprdem),max(drprreel) from prets,emprunteurs where prets.id_empr=emprunteurs.id_empr and dcrea_pr>=" & strNouvReq, oDataSet)
             'if any row
             If IsDBNull(oDataSet.Tables.Item(0).Rows.Item(0).Item(0)) = False Then
                'Déterminer le min entre la réservation et le retrait
@@ -221,7 +221,7 @@ Friend Class frmPlanning
          C1FGPrets.AddItem(oDataSetPrets.Tables.Item(0).Rows.Item(i).Item(0) & Chr(9) & oDataSetPrets.Tables.Item(0).Rows.Item(i).Item(1) & " - " & AfficheStr(oDataSetPrets.Tables.Item(0).Rows.Item(i).Item(6)))
 
          'Mettre une ligne en couleur s'il éxiste une reservation deadline dans le passé non traitée 
-         If vDateMin < Now And oDataSetPrets.Tables.Item(0).Rows.Item(i).Item(2) = 0 Then
+         If oDataSetPrets.Tables.Item(0).Rows.Item(i).Item(3) < Now And oDataSetPrets.Tables.Item(0).Rows.Item(i).Item(2) = 0 Then
             rg = C1FGPrets.GetCellRange(C1FGPrets.Rows.Count - 1, 1, C1FGPrets.Rows.Count - 1, 1)
             rg.Style = PersoStyle
          Else

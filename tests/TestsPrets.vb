@@ -10,7 +10,7 @@ Public Class TestsPrets
         If Lire("select count(*) from pieces") = 0 Then
             ExecuteSQL("insert into emprunteurs values('DUPONT','Jean Dupont',null,1,null,null,null,null,null,null,0,'E0001')")
             ExecuteSQL("insert into emprunteurs values('MARTIN','Paul Martin',null,1,null,null,null,null,null,null,0,'E0002')")
-            For i As Integer = 10 To 40
+            For i As Integer = 10 To 49
                 ExecuteSQL("insert into pieces values('P" & i & "',null,null,null,null,null,'Pièce " & i & "','000" & i & "',null,null,0,null,null)")
             Next
         End If
@@ -36,20 +36,30 @@ Public Class TestsPrets
         Next
     End Sub
 
+    ''' <summary>Le bouton Prêts de la fenêtre principale ; le prêt donné est choisi d'un clic dans la liste.</summary>
     Private Function Gestion(Optional ByVal pret As String = "") As FrmGestionPrets
         Principale.TSBPrets.PerformClick()
         Application.DoEvents()
         Dim g As FrmGestionPrets = Application.OpenForms.OfType(Of FrmGestionPrets)().Last()
         If pret <> "" Then
-            g.C1FGPrets.Row = g.C1FGPrets.FindRow(pret, 1, 4, False, True, False)
+            g.C1FGPrets.Row = Ligne(g.C1FGPrets, pret, 4)
             Evenement(g.C1FGPrets, "OnClick", EventArgs.Empty)
         End If
         Return g
     End Function
 
-    ''' <summary>Ce que fait la souris sur un contrôle (clic, double clic, bouton enfoncé hors des cellules).</summary>
+    Private Shared Function Ligne(ByVal grille As C1.Win.C1FlexGrid.C1FlexGrid, ByVal texte As String, ByVal col As Integer) As Integer
+        Return grille.FindRow(texte, 1, col, False, True, False)
+    End Function
+
+    ''' <summary>Ce que fait l'utilisateur sur un contrôle (clic, sortie du champ, bouton de la souris enfoncé hors des cellules).</summary>
     Private Shared Sub Evenement(ByVal c As Control, ByVal nom As String, ByVal e As EventArgs)
         GetType(Control).GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    Private Shared Sub ClicDroit(ByVal grille As C1.Win.C1FlexGrid.C1FlexGrid, ByVal row As Integer)
+        grille.Row = row
+        Evenement(grille, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, -1, -1, 0))
     End Sub
 
     ''' <summary>Code lu par la douchette : le texte puis Entrée.</summary>
@@ -61,12 +71,37 @@ Public Class TestsPrets
     ''' <summary>Ajoute la pièce au prêt ouvert, sortie tout de suite ou prévue.</summary>
     Private Shared Sub Ajouter(ByVal s As FrmSortiePiecesPret, ByVal piece As String, ByVal sortir As Boolean)
         s.ChkSortir.Checked = sortir
-        s.C1FGGene.Row = s.C1FGGene.FindRow(piece, 1, 0, False, True, False)
+        s.C1FGGene.Row = Ligne(s.C1FGGene, piece, 0)
         s.__TlbFonctions_1_Button1.PerformClick()
     End Sub
 
     <Fact>
-    Public Sub Nouveau_pret_avec_une_ligne_sortie_et_une_prevue()
+    Public Sub Liste_filtree_par_dates_et_etats_et_panneau_des_lignes()
+        PretEnBase("PF-A", "DUPONT", Today, Today.AddDays(1), 0, "P48")
+        PretEnBase("PF-B", "DUPONT", Today, Today.AddDays(1), 2)
+        PretEnBase("PF-C", "MARTIN", Today, Today.AddDays(1), 0)
+        ExecuteSQL("update prets set dcrea_pr=" & FcDate(2, Today.AddDays(-40)) & " where num_pr='PF-C'")
+        Dim g As FrmGestionPrets = Gestion("PF-A")
+        Assert.Equal(AfficheDate(0, Today.AddDays(-40)), g.TxtDate0.Text)
+        Assert.True(Ligne(g.C1FGPrets, "PF-C", 4) > 0)
+        Assert.Equal(-1, Ligne(g.C1FGPrets, "PF-B", 4))
+        Assert.True(g.FraDetail.Visible)
+        Assert.Equal("P48", g.C1FGLignes(1, 1))
+
+        Evenement(g.ChkEtat2, "OnClick", EventArgs.Empty)
+        Assert.True(Ligne(g.C1FGPrets, "PF-B", 4) > 0)
+        g.TxtDate0.Text = AfficheDate(0, Today.AddDays(-1))
+        Evenement(g.TxtDate0, "OnLeave", EventArgs.Empty)
+        Assert.Equal(-1, Ligne(g.C1FGPrets, "PF-C", 4))
+        Assert.True(Ligne(g.C1FGPrets, "PF-A", 4) > 0)
+
+        g.CmdLigne.PerformClick()
+        Assert.False(g.FraDetail.Visible)
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Nouveau_pret_avec_une_ligne_sortie_et_une_prevue_puis_sa_fiche()
         Dim g As FrmGestionPrets = Gestion()
         Dim numero As String = ""
         Dim lignes As Integer
@@ -94,22 +129,57 @@ Public Class TestsPrets
         Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P10'"))
         Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P11'"))
         Assert.Equal(1L, Lire("select count(*) from mvts_pieces where id_piece='P10' and typemvt=1"))
-        Dim r As Integer = g.C1FGPrets.FindRow(numero, 1, 4, False, True, False)
+        Dim r As Integer = Ligne(g.C1FGPrets, numero, 4)
         Assert.Equal(LireChaine(159), g.C1FGPrets(r, 3))
+
+        ClicDroit(g.C1FGPrets, r)
+        Assert.Same(vgMenuPretComplet, g.ContextMenuStrip)
+        Dim fiche As String = ""
+        Repondre(Of FrmInfoPret)(Sub(f)
+                                     fiche = f.TxtMoDop1.Text & " " & f.TxtMoDop10.Text & " " & (f.C1FGLignes.Rows.Count - 1) & " " & (f.C1FGHisto.Rows.Count - 1)
+                                     f.ToolStripButton1.PerformClick()
+                                 End Sub)
+        Principale.MnuBSF3.PerformClick()
+        Assert.Equal("DUPONT " & LireChaine(159) & " 2 1", fiche)
         Ecran("gestion")
+
+        Dim suivant As String = ""
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     suivant = c.TxtMoDop0.Text
+                                     Repondre(Of FrmCreerEmprunteur)(Sub(e)
+                                                                         e.TxtEmpr0.Text = "nouveau"
+                                                                         e.TxtEmpr1.Text = "Nouvel emprunteur"
+                                                                         e.CmdVA0.PerformClick()
+                                                                     End Sub)
+                                     c.cmdCreer.PerformClick()
+                                     c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(2))
+                                     Repondre(Of FrmSortiePiecesPret)(Sub(s)
+                                                                          Repondre(Of FrmDialogueRes)(Sub(d) d.cmdNon.PerformClick())
+                                                                          s._TlbLignes_Button1.PerformClick()
+                                                                      End Sub)
+                                     c.CmdVa0.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button1.PerformClick()
+        Assert.Equal(Left(numero, 12) & (CInt(Mid(numero, 13)) + 1), suivant)
+        Assert.Equal("NOUVEAU", Lire("select id_empr from prets where num_pr='" & suivant & "'"))
         g.Close()
     End Sub
 
     <Fact>
-    Public Sub Modifier_un_pret_et_refuser_une_piece_deja_prevue()
+    Public Sub Modifier_un_pret_et_ses_lignes_en_refusant_une_piece_deja_prevue()
         PretEnBase("PM-A", "MARTIN", Today.AddDays(9), Today.AddDays(12), 0, "P13")
         PretEnBase("PM-B", "DUPONT", Today.AddDays(10), Today.AddDays(11), 0, "P12")
         Dim g As FrmGestionPrets = Gestion("PM-B")
         Dim question As String = ""
-        Dim lignes As Integer
+        Dim lignes As String = ""
         Repondre(Of FrmCreaPret)(Sub(c)
                                      c.TxtMoDop3.Text = "Tournage"
                                      c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(14))
+                                     Repondre(Of FrmRechEmpr)(Sub(e)
+                                                                  e.C1FGEquip.Row = Ligne(e.C1FGEquip, "MARTIN", 0)
+                                                                  e.CmdVA0.PerformClick()
+                                                              End Sub)
+                                     c.CmdEmpr.PerformClick()
                                      Repondre(Of FrmSortiePiecesPret)(Sub(s)
                                                                           Ajouter(s, "P14", False)
                                                                           Repondre(Of FrmDialogueRes)(Sub(d)
@@ -117,19 +187,26 @@ Public Class TestsPrets
                                                                                                           d.cmdNon.PerformClick()
                                                                                                       End Sub)
                                                                           Ajouter(s, "P13", False)
-                                                                          lignes = s.C1FGSorties.Rows.Count - 1
+                                                                          s.C1FGSorties.Row = 1
+                                                                          Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+                                                                          s.__TlbFonctions_0_Button3.PerformClick()
+                                                                          For i As Integer = 1 To s.C1FGSorties.Rows.Count - 1
+                                                                              lignes &= s.C1FGSorties(i, 1) & " "
+                                                                          Next
                                                                           s._TlbLignes_Button1.PerformClick()
                                                                       End Sub)
                                      c.CmdVa0.PerformClick()
                                  End Sub)
         g.TlbPrets_Button3.PerformClick()
         Assert.Equal(LireChaine(379) & " : PM-A", question)
-        Assert.Equal(2, lignes)
+        Assert.Equal("P14 ", lignes)
+        Assert.Equal("MARTIN", Lire("select id_empr from prets where num_pr='PM-B'"))
         Assert.Equal("Tournage", Lire("select objet from prets where num_pr='PM-B'"))
-        Assert.Equal(Today.AddDays(14), Lire("select dr_pr_dem from lignes_prets where num_pr='PM-B' and nl_pr=1"))
-        Dim r As Integer = g.C1FGPrets.FindRow("PM-B", 1, 4, False, True, False)
+        Assert.Equal(Today.AddDays(14), Lire("select dr_pr_dem from lignes_prets where num_pr='PM-B' and id_piece='P14'"))
+        Dim r As Integer = Ligne(g.C1FGPrets, "PM-B", 4)
+        Assert.Equal("MARTIN - Paul Martin", g.C1FGPrets(r, 2))
         Assert.Equal("Tournage", g.C1FGPrets(r, 9))
-        Assert.Equal(2, g.C1FGLignes.Rows.Count - 1)
+        Assert.Equal("P14", g.C1FGLignes(1, 1))
         g.Close()
     End Sub
 
@@ -142,8 +219,8 @@ Public Class TestsPrets
         g.TlbPrets_Button5.PerformClick()
         Assert.Equal(0L, Lire("select count(*) from prets where num_pr='PS-A'"))
         Assert.Equal(0L, Lire("select count(*) from lignes_prets where num_pr='PS-A'"))
-        Assert.Equal(-1, g.C1FGPrets.FindRow("PS-A", 1, 4, False, True, False))
-        g.C1FGPrets.Row = g.C1FGPrets.FindRow("PS-B", 1, 4, False, True, False)
+        Assert.Equal(-1, Ligne(g.C1FGPrets, "PS-A", 4))
+        g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PS-B", 4)
         Dim lu = MessageSuivant()
         g.TlbPrets_Button5.PerformClick()
         Assert.Equal(LireChaine(189), lu())
@@ -182,8 +259,7 @@ Public Class TestsPrets
     Public Sub Une_ligne_sa_sortie_et_la_correction_de_sa_date()
         PretEnBase("PL-A", "DUPONT", Today, Today.AddDays(2), 0, "P20")
         Dim g As FrmGestionPrets = Gestion("PL-A")
-        Dim corrige As Date = Now.AddHours(1)
-        Dim etiquette As String = ""
+        Dim corrige As Date = CDate(AfficheDate(1, Now.AddHours(1)))
         Repondre(Of FrmCreaSortiePret)(Sub(f)
                                            Repondre(Of FrmEditionAdrBS)(Sub(e) e.CmdVa0.PerformClick())
                                            f._TlbFonctions_Button1.PerformClick()
@@ -192,17 +268,16 @@ Public Class TestsPrets
                                                                             e.CmdVa0.PerformClick()
                                                                         End Sub)
                                            f._TlbFonctions_Button3.PerformClick()
-                                           etiquette = f.LblSortie.Text
                                            f.TxtAdrBS7.Text = "Rayure côté gauche"
                                            f.CmdVa0.PerformClick()
                                        End Sub)
         g.C1FGLignes.Row = 1
         g._TlbFonctions_Button1.PerformClick()
-        Dim jour As Date = CDate(AfficheDate(1, corrige))
         Assert.Equal(1S, LireEtatPret("PL-A"))
         Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P20'"))
-        Assert.Equal(jour, Lire("select dd_pr_reel from lignes_prets where num_pr='PL-A'"))
-        Assert.Equal(jour, Lire("select ddprreel from prets where num_pr='PL-A'"))
+        Assert.Equal(1L, Lire("select count(*) from mvts_pieces where numpr='PL-A' and typemvt=1"))
+        Assert.Equal(corrige, Lire("select dd_pr_reel from lignes_prets where num_pr='PL-A'"))
+        Assert.Equal(corrige, Lire("select ddprreel from prets where num_pr='PL-A'"))
         Assert.Equal("Rayure côté gauche", Lire("select comdep from lignes_prets where num_pr='PL-A'"))
         Assert.Equal(LireChaine(159), g.C1FGLignes(1, 3))
         g.Close()
@@ -243,10 +318,11 @@ Public Class TestsPrets
         Assert.Equal(1S, LireEtatPret("PR-A"))
         Assert.Equal(retour, Lire("select dr_pr_reel from lignes_prets where num_pr='PR-A' and nl_pr=2"))
         Assert.Equal("Rendu sale", Lire("select comret from lignes_prets where num_pr='PR-A' and nl_pr=2"))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P21'"))
         Assert.Equal(-1S, Lire("select etatsys from pieces where id_piece='P23'"))
         Assert.Equal(1L, Lire("select count(*) from mvts_pieces where numpr='PR-A' and typemvt=20"))
 
-        g.C1FGPrets.Row = g.C1FGPrets.FindRow("PR-A", 1, 4, False, True, False)
+        g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PR-A", 4)
         Repondre(Of FrmRetourPret)(Sub(r)
                                        Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
                                        r._TlbFonctions_Button1.PerformClick()
@@ -260,29 +336,39 @@ Public Class TestsPrets
     End Sub
 
     <Fact>
-    Public Sub Planning_des_prets_et_menus()
+    Public Sub Planning_des_prets_et_de_leurs_lignes_avec_ses_menus()
         PretEnBase("PP-A", "DUPONT", Today.AddDays(1), Today.AddDays(3), 0, "P25")
         PretEnBase("PP-B", "MARTIN", Today, Today.AddDays(5), 1, "P26", "P27")
+        PretEnBase("PP-C", "DUPONT", Today.AddDays(-2), Today.AddDays(60), 0)
         Dim g As FrmGestionPrets = Gestion()
         g.TlbPrets_Button14.PerformClick()
         Application.DoEvents()
         Dim p As frmPlanning = Application.OpenForms.OfType(Of frmPlanning)().Last()
         Ecran("planning")
-        Dim r As Integer = p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False)
-        Assert.True(r > 1)
-        p.C1FGPrets.Row = r
-        Evenement(p.C1FGPrets, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, -1, -1, 0))
+        Dim a As Integer = p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False)
+        Dim b As Integer = p.C1FGPrets.FindRow("PP-B", 2, 0, False, True, False)
+        Dim c As Integer = p.C1FGPrets.FindRow("PP-C", 2, 0, False, True, False)
+        Assert.True(a > 1 And b > 1 And c > 1)
+        Assert.Equal(Today.AddDays(60).Day, CInt(p.C1FGPrets(1, p.C1FGPrets.Cols.Count - 1)))
+        Assert.Null(p.C1FGPrets.GetCellRange(a, 1, a, 1).Style)
+        Assert.Equal("PersoStyle", p.C1FGPrets.GetCellRange(c, 1, c, 1).Style.Name)
+
+        p.C1FGPrets.Row = b
+        p.CmdLigne.PerformClick()
+        Assert.True(p.C1FGLignes.Visible)
+        Assert.Equal(2, p.C1FGLignes.Rows.Count - 1)
+        ClicDroit(p.C1FGLignes, 2)
+        Assert.Equal("P27", vgIdPiece_Info)
+        Assert.Same(vgMenuPiece, p.ContextMenuStrip)
+        ClicDroit(p.C1FGPrets, a)
         Assert.Equal("PP-A", vgPret_Info)
         Assert.Equal("DUPONT", vgIdElem_Info)
         Assert.Same(vgMenuPretComplet, p.ContextMenuStrip)
-        Dim lignes As Integer
-        Repondre(Of FrmInfoPret)(Sub(f)
-                                     lignes = f.C1FGLignes.Rows.Count - 1
-                                     f.ToolStripButton1.PerformClick()
-                                 End Sub)
-        Principale.MnuBSF3.PerformClick()
-        Assert.Equal(1, lignes)
-        p.Close()
+
+        Evenement(p.ChkEtat1, "OnClick", EventArgs.Empty)
+        Assert.Equal(-1, p.C1FGPrets.FindRow("PP-B", 2, 0, False, True, False))
+        Assert.True(p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False) > 1)
+        p.TlbPlanning_Button1.PerformClick()
         g.Close()
     End Sub
 
