@@ -373,6 +373,109 @@ Public Class TestsPrets
     End Sub
 
     <Fact>
+    Public Sub Refus_de_la_gestion_des_prets()
+        PretEnBase("PX-A", "DUPONT", Today, Today.AddDays(2), 0, "P40")
+        PretEnBase("PX-B", "MARTIN", Today, Today.AddDays(2), 1, "P41")
+        PretEnBase("PX-C", "MARTIN", Today.AddDays(-5), Today.AddDays(-1), 2, "P42")
+        Dim g As FrmGestionPrets = Gestion()
+        Dim messages As New List(Of String)
+        Dim numero As String = ""
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     numero = c.TxtMoDop0.Text
+                                     c.TextDropList_Empr.Text = ""
+                                     c.TextDropList_Empr.Focus()
+                                     c.txtDateRetDem.Focus()
+                                     c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(3))
+                                     Dim lu = MessageSuivant()
+                                     c.CmdVa0.PerformClick()
+                                     messages.Add(lu())
+                                     c.TextDropList_Empr.Text = "DUPONT"
+                                     c.TextDropList_Empr.Focus()
+                                     c.txtDateRetDem.Focus()
+                                     c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(-3))
+                                     lu = MessageSuivant()
+                                     c.CmdVa0.PerformClick()
+                                     messages.Add(lu())
+                                     c.CmdVa1.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button1.PerformClick()
+        Assert.Equal(0L, Lire("select count(*) from prets where num_pr='" & numero & "'"))
+
+        g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PX-A", 4)
+        Dim lignes As Integer
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     Repondre(Of FrmSortiePiecesPret)(Sub(s)
+                                                                          Ajouter(s, "P40", True)
+                                                                          Dim lu = MessageSuivant()
+                                                                          Ajouter(s, "P41", True)
+                                                                          messages.Add(lu())
+                                                                          lignes = s.C1FGSorties.Rows.Count - 1
+                                                                          s.C1FGSorties.Row = 1
+                                                                          Repondre(Of FrmCreaSortiePret)(Sub(f)
+                                                                                                             Repondre(Of FrmEditionAdrBS)(Sub(e)
+                                                                                                                                              e.TxtLigne1.Text = AfficheDate(1, Now.AddDays(1))
+                                                                                                                                              lu = MessageSuivant()
+                                                                                                                                              e.CmdVa0.PerformClick()
+                                                                                                                                              messages.Add(lu())
+                                                                                                                                              e.CmdVa1.PerformClick()
+                                                                                                                                          End Sub)
+                                                                                                             f._TlbFonctions_Button1.PerformClick()
+                                                                                                             f.CmdVa1.PerformClick()
+                                                                                                         End Sub)
+                                                                          s.__TlbFonctions_0_Button1.PerformClick()
+                                                                          s._TlbLignes_Button1.PerformClick()
+                                                                      End Sub)
+                                     c.CmdVa0.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button3.PerformClick()
+        Assert.Equal(2, lignes)
+        Assert.Equal(0L, Lire("select count(*) from lignes_prets where num_pr='PX-A' and etat>0"))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P40'"))
+
+        Evenement(g.ChkEtat2, "OnClick", EventArgs.Empty)
+        g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PX-C", 4)
+        Dim suppression = MessageSuivant()
+        g.TlbPrets_Button5.PerformClick()
+        messages.Add(suppression())
+        Assert.Equal({LireChaine(26), LireChaine(26), LireChaine(104), LireChaine(239), LireChaine(181)}, messages)
+        Assert.Equal(1L, Lire("select count(*) from prets where num_pr='PX-C'"))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Refus_des_mouvements_rapides()
+        PretEnBase("PX-D", "MARTIN", Today, Today.AddDays(2), 1, "P43")
+        Dim messages As New List(Of String)
+        Dim etat As String = ""
+        Repondre(Of FrmMvtsRapides)(Sub(m)
+                                        m.TxtSortie0.Text = "inconnu"
+                                        m.TxtSortie0.Focus()
+                                        m.TxtSortie2.Focus()
+                                        etat = m.LblMess.Text & " " & m.CmdVA0.Enabled
+                                        m.TxtSortie0.Text = "dupont"
+                                        m.TxtSortie0.Focus()
+                                        m.TxtSortie2.Focus()
+                                        etat &= " " & m.TxtSortie0.Text & " " & m.CmdVA0.Enabled
+                                        Dim lu = MessageSuivant()
+                                        Scanner(m.TxtSortie2, "00043")
+                                        messages.Add(lu())
+                                        etat &= " " & (m.C1FGSorties.Rows.Count - 1)
+                                        m._TlbLignes_Button1.PerformClick()
+                                    End Sub)
+        Principale.cmdSorties.PerformClick()
+        Repondre(Of FrmMvtsRapides)(Sub(m)
+                                        Dim lu = MessageSuivant()
+                                        Scanner(m.TxtRetour0, "00044")
+                                        messages.Add(lu())
+                                        m._TlbLignes_Button1.PerformClick()
+                                    End Sub)
+        Principale.cmdRetours.PerformClick()
+        Assert.Equal(LireChaine(26) & " False DUPONT True 0", etat)
+        Assert.Equal({LireChaine(197), LireChaine(326)}, messages)
+        Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P43'"))
+    End Sub
+
+    <Fact>
     Public Sub Mouvements_rapides_sortie_et_retours_par_codes_barres()
         Dim lu As Func(Of String) = Nothing
         Dim retourPrevu As String = ""
