@@ -101,8 +101,8 @@ Friend Class FrmRechEmpr
             Obj_Res_Dranotra.Message(195)
             Exit Sub
         End If
-        ' Close ends the dialog without disposing it, and gives back the forms that ShowDialog
-        ' disabled (Hide leaves them disabled under Mono).
+        ' Close ends the dialog without disposing it, so its choices stay readable by the caller, and
+        ' gives back the forms that ShowDialog disabled (Hide leaves them disabled under Mono).
         Me.Close()
     End Sub
 	
