@@ -103,12 +103,10 @@ Friend Class FrmRetourPret
 		Next 
 		
 		rsLignesPret.Dispose()
-		' The loan itself is closed only when every line succeeded. After any failure it stays
-		' open.
+		' The loan itself is closed on exit, once none of its lines is below state 2 (planned lines
+		' included).
 		If bok = False Then
 			Obj_Res_Dranotra.Message(344, "")
-		Else
-			ExecuteSQL("update prets set etat=2,drprreel=" & FcDate(2, Now) & " where num_pr=" & FcStr(vgNumPret))
 		End If
 		
 		RemplirLignesPret()

@@ -1,4 +1,5 @@
 ' Prêts : gestion (FrmGestionPrets), lignes, départs, retours, planning et mouvements rapides, sur la base réelle
+Imports System.IO
 Imports System.Reflection
 
 Public Class TestsPrets
@@ -67,6 +68,26 @@ Public Class TestsPrets
         champ.Text = code
         Evenement(champ, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
+
+    ''' <summary>Répond à la boîte de la bibliothèque d'impression (FrmImpression) dès qu'elle est ouverte.</summary>
+    Private Shared Sub Impression(ByVal action As Action(Of Form))
+        Dim minuterie As New Timer With {.Interval = 100}
+        AddHandler minuterie.Tick,
+            Sub()
+                Dim f As Form = Application.OpenForms("FrmImpression")
+                If f Is Nothing Then Return
+                minuterie.Stop()
+                action(f)
+            End Sub
+        minuterie.Start()
+    End Sub
+
+    ''' <summary>Exporte la fiche (0) ou la liste (1) choisie dans la boîte d'impression et rend le texte exporté.</summary>
+    Private Shared Function Exporter(ByVal f As Form, ByVal modele As Integer) As String
+        CType(f.Controls("CboModele"), ComboBox).SelectedIndex = modele
+        CType(f.Controls("CmdExporter"), Button).PerformClick()
+        Return File.ReadAllText(f.Controls("LblEtat").Text)
+    End Function
 
     ''' <summary>Ajoute la pièce au prêt ouvert, sortie tout de suite ou prévue.</summary>
     Private Shared Sub Ajouter(ByVal s As FrmSortiePiecesPret, ByVal piece As String, ByVal sortir As Boolean)
@@ -154,13 +175,19 @@ Public Class TestsPrets
                                      c.cmdCreer.PerformClick()
                                      c.txtDateRetDem.Text = AfficheDate(1, Today.AddDays(2))
                                      Repondre(Of FrmSortiePiecesPret)(Sub(s)
-                                                                          Repondre(Of FrmDialogueRes)(Sub(d) d.cmdNon.PerformClick())
+                                                                          Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
                                                                           s._TlbLignes_Button1.PerformClick()
                                                                       End Sub)
                                      c.CmdVa0.PerformClick()
                                  End Sub)
+        Dim bon As String = ""
+        Impression(Sub(f)
+                       bon = Exporter(f, 0)
+                       f.Close()
+                   End Sub)
         g.TlbPrets_Button1.PerformClick()
         Assert.Equal(Left(numero, 12) & (CInt(Mid(numero, 13)) + 1), suivant)
+        Assert.Contains(suivant & vbTab & "NOUVEAU", bon)
         Assert.Equal("NOUVEAU", Lire("select id_empr from prets where num_pr='" & suivant & "'"))
         g.Close()
     End Sub
@@ -286,6 +313,8 @@ Public Class TestsPrets
     <Fact>
     Public Sub Retours_cochees_une_ligne_une_destruction_puis_toutes()
         PretEnBase("PR-A", "MARTIN", Today.AddDays(-2), Today.AddDays(2), 1, "P21", "P22", "P23", "P24")
+        PretEnBase("PR-B", "DUPONT", Today.AddDays(-1), Today.AddDays(1), 1, "P28")
+        ExecuteSQL("insert into lignes_prets values('PR-B',2,'P29',0," & FcDate(2, Today) & ",null," & FcDate(2, Today.AddDays(1)) & ",null,null,null)")
         Dim g As FrmGestionPrets = Gestion("PR-A")
         Dim retour As Date = CDate(AfficheDate(1, Now.AddHours(-3)))
         Dim etats As New List(Of String)
@@ -322,16 +351,23 @@ Public Class TestsPrets
         Assert.Equal(-1S, Lire("select etatsys from pieces where id_piece='P23'"))
         Assert.Equal(1L, Lire("select count(*) from mvts_pieces where numpr='PR-A' and typemvt=20"))
 
+        Dim toutRentrer As Action(Of FrmRetourPret) = Sub(r)
+                                                          Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+                                                          r._TlbFonctions_Button1.PerformClick()
+                                                          r._TlbRetours_Button1.PerformClick()
+                                                      End Sub
         g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PR-A", 4)
-        Repondre(Of FrmRetourPret)(Sub(r)
-                                       Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
-                                       r._TlbFonctions_Button1.PerformClick()
-                                       r._TlbRetours_Button1.PerformClick()
-                                   End Sub)
+        Repondre(toutRentrer)
         g.TlbPrets_Button9.PerformClick()
         Assert.Equal(2S, LireEtatPret("PR-A"))
         Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P24'"))
         Assert.Equal(3L, Lire("select count(*) from mvts_pieces where numpr='PR-A' and typemvt=2"))
+
+        g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PR-B", 4)
+        Repondre(toutRentrer)
+        g.TlbPrets_Button9.PerformClick()
+        Assert.Equal(1S, LireEtatPret("PR-B"))
+        Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P28'"))
         g.Close()
     End Sub
 
@@ -369,6 +405,32 @@ Public Class TestsPrets
         Assert.Equal(-1, p.C1FGPrets.FindRow("PP-B", 2, 0, False, True, False))
         Assert.True(p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False) > 1)
         p.TlbPlanning_Button1.PerformClick()
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Impression_des_prets_coches_ou_de_la_liste()
+        PretEnBase("PI-A", "DUPONT", Today, Today.AddDays(1), 0, "P45")
+        PretEnBase("PI-B", "MARTIN", Today, Today.AddDays(1), 1, "P46")
+        PretEnBase("PI-C", "MARTIN", Today, Today.AddDays(1), 2)
+        ExecuteSQL("update emprunteurs set email='jd@localhost' where id_empr='DUPONT'")
+        Dim g As FrmGestionPrets = Gestion("PI-A")
+        g.C1FGPrets(Ligne(g.C1FGPrets, "PI-B", 4), 0) = True
+        Dim fiches As String = "", liste As String = ""
+        Impression(Sub(f)
+                       fiches = Exporter(f, 0)
+                       liste = Exporter(f, 1)
+                       f.Close()
+                   End Sub)
+        g.TlbPrets_Button15.PerformClick()
+        Assert.Contains("PI-B", fiches)
+        Assert.DoesNotContain("PI-A", fiches)
+        Assert.DoesNotContain("PI-C", fiches)
+        Assert.Contains("PI-A", liste)
+        Assert.Contains("PI-B", liste)
+        Assert.DoesNotContain("PI-C", liste)
+        Assert.Equal("PI-A", ObjImpression.StructMessagerie.SujetMessage)
+        Assert.Equal("jd@localhost", ObjImpression.StructMessagerie.EnvoiaMessage)
         g.Close()
     End Sub
 
