@@ -23,11 +23,6 @@ Public Class TestsPrets
         Return ds.Tables(0).Rows(0).Item(0)
     End Function
 
-    Private Shared Sub Ecran(ByVal nom As String)
-        Application.DoEvents()
-        Process.Start("import", "-window root /tmp/" & nom & ".png").WaitForExit()
-    End Sub
-
     ''' <summary>Prêt écrit comme FrmCreaPret l'écrit, ses lignes prévues (état 0) ou sorties (état 1, pièces dehors).</summary>
     Private Shared Sub PretEnBase(ByVal num As String, ByVal empr As String, ByVal debut As Date, ByVal fin As Date, ByVal etat As Integer, ParamArray pieces() As String)
         ExecuteSQL("insert into prets values(" & FcStr(num) & "," & FcStr(empr) & ",null,null," & FcDate(2, Now) & "," & FcDate(2, debut) & "," & FcDate(2, fin) & "," & If(etat = 1, FcDate(2, debut), "null") & ",null," & etat & ",0)")
@@ -136,7 +131,6 @@ Public Class TestsPrets
                                                                           Ajouter(s, "P10", True)
                                                                           Ajouter(s, "P11", False)
                                                                           lignes = s.C1FGSorties.Rows.Count - 1
-                                                                          Ecran("sortiepieces")
                                                                           Repondre(Of FrmDialogueRes)(Sub(d) d.cmdNon.PerformClick())
                                                                           s._TlbLignes_Button1.PerformClick()
                                                                       End Sub)
@@ -162,7 +156,6 @@ Public Class TestsPrets
                                  End Sub)
         Principale.MnuBSF3.PerformClick()
         Assert.Equal("DUPONT " & LireChaine(159) & " 2 1", fiche)
-        Ecran("gestion")
 
         Dim suivant As String = ""
         Repondre(Of FrmCreaPret)(Sub(c)
@@ -339,7 +332,6 @@ Public Class TestsPrets
                                        For i As Integer = 1 To 4
                                            etats.Add(r.C1FGLignes(i, 2))
                                        Next
-                                       Ecran("retours")
                                        r._TlbRetours_Button1.PerformClick()
                                    End Sub)
         g.TlbPrets_Button9.PerformClick()
@@ -380,7 +372,6 @@ Public Class TestsPrets
         g.TlbPrets_Button14.PerformClick()
         Application.DoEvents()
         Dim p As frmPlanning = Application.OpenForms.OfType(Of frmPlanning)().Last()
-        Ecran("planning")
         Dim a As Integer = p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False)
         Dim b As Integer = p.C1FGPrets.FindRow("PP-B", 2, 0, False, True, False)
         Dim c As Integer = p.C1FGPrets.FindRow("PP-C", 2, 0, False, True, False)
@@ -554,7 +545,6 @@ Public Class TestsPrets
                                         m.TxtSortie2.Text = "00031"
                                         m.CmdVA0.PerformClick()
                                         m.CmdVA0.PerformClick()
-                                        Ecran("rapides")
                                         m._TlbLignes_Button1.PerformClick()
                                     End Sub)
         Principale.cmdSorties.PerformClick()
