@@ -104,11 +104,14 @@ Friend Class FrmInformationPiece
                 ImgPiece.Visible = False
             End Try
             DsTemp.Dispose()
-            ' The place is looked up with the code just shown in txtLieu.
+            ' The place is looked up with the code just shown in txtLieu, and skipped, like the owner
+            ' below, when the record has no place.
+            If txtLieu.Text <> "" Then
             Call OuvrirDataSet("select * from lieux where codelieu=" & FcStr(txtLieu.Text), DsTemp)
             txtDetailLieu.Text = AfficheStr(DsTemp.Tables(0).Rows(0).Item(2)) & vbCrLf & AfficheStr(DsTemp.Tables(0).Rows(0).Item(3)) & " " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(4) & vbCrLf & vbCrLf)
             If IsDBNull(DsTemp.Tables(0).Rows(0).Item(6)) = False Then txtDetailLieu.Text = txtDetailLieu.Text & LireChaine(95) & " : " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(6))
             DsTemp.Dispose()
+            End If
             ' The owner lookup is skipped when the record has no owner id.
             If txtProp.Text <> "" Then
                 Call OuvrirDataSet("select * from proprietaires where idprop=" & FcStr(txtProp.Text), DsTemp)
