@@ -643,7 +643,8 @@ Friend Class FrmPrincipale
                 pInfo.CreateNoWindow = True
                 pInfo.WindowStyle = ProcessWindowStyle.Normal
                 'UPGRADE_WARNING: Impossible de résoudre la propriété par défaut de l'objet DSDernPhoto.Tables().Rows(). Cliquez ici pour plus d'informations.
-                pInfo.FileName = DSDernPhoto.Tables(0).Rows(0).Item(0)
+                ' Mono's shell execute never hands a file on (its fall-back to xdg-open gives up), so xdg-open gets it quoted.
+                pInfo.FileName = "xdg-open" : pInfo.Arguments = """" & CStr(DSDernPhoto.Tables(0).Rows(0).Item(0)).Replace("\", "\\").Replace("""", "\""") & """"
                 pInfo.UseShellExecute = True
                 'Démarre le processus explorer.exe.
                 System.Diagnostics.Process.Start(pInfo)
