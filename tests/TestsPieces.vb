@@ -392,18 +392,23 @@ Public Class TestsPieces
                                      End Sub)
         Clic(h.CmdPiece)
         Assert.Equal("H2/PRH2", mvts())
+        h.TxtPiece.Focus()
+        h.TxtPiece.Text = "h1"
+        h.C1FGMvts.Focus()
+        Application.DoEvents()
+        Assert.Equal("H1/PRH0", mvts())
         Dim fichier As String = Nothing
         RepondreA("FrmImpression", Sub(i)
                                        CType(i.Controls("CmdExporter"), Button).PerformClick()
                                        fichier = i.Controls("LblEtat").Text
                                        i.Close()
                                    End Sub)
-        h.C1FGMvts.Row = h.C1FGMvts.FindRow("H2", 1, 1, True, True, False)
+        h.C1FGMvts.Row = h.C1FGMvts.FindRow("H1", 1, 1, True, True, False)
         Clic(h._TlbDemande_Button1)
         Dim lignes = IO.File.ReadAllLines(fichier)
         Assert.Equal(LireChaine(49), lignes(0))
         Assert.Equal(3, lignes.Length)
-        Assert.Contains("PRH2", lignes(2))
+        Assert.Contains("PRH0", lignes(2))
         h.Close()
         f.Close()
     End Sub
