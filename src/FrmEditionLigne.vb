@@ -49,13 +49,14 @@ Friend Class FrmEditionLigne
 		
 		RetourValide = True
 		
-		' The form is hidden, not closed, so the caller can still read its fields.
-		Me.Hide()
+		' Closed, not hidden (a hidden modal form leaves its caller disabled under Mono); a modal form
+		' is not disposed by closing, so the caller can still read its fields.
+		Me.Close()
 	End Sub
 	
 	Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		Me.Hide()
+		Me.Close()
 	End Sub
 	
 	Private Sub CmdPiece1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdPiece1.Click
