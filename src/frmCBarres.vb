@@ -25,7 +25,8 @@ Friend Class FrmCBarres
         RemplirC1FGPieces()
     End Sub
 
-    Private Sub FrmCBarres_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+    ' Shown too: where no window manager runs (Xvfb), Mono never activates the form.
+    Private Sub FrmCBarres_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         If AffichageNumUn = True Then
             ' The flag must be cleared before the fill below, because RemplirC1FGPieces does
             ' nothing while AffichageNumUn is True. That same guard ignores the
@@ -140,9 +141,6 @@ Friend Class FrmCBarres
 
         ' The list is never empty here, because of the check above.
         CboModeles.SelectedIndex = 0
-        ' PrintPage draws from this form's fields, so ImpCB depends on this handler being
-        ' attached.
-        AddHandler Imprimante.PrintPage, AddressOf PrDoc_PrintPage
 
     End Sub
 
@@ -203,7 +201,8 @@ Friend Class FrmCBarres
                                 & FrmLienTem.TxtTaches29.Text & vbTab _
                                 & FrmLienTem.TxtTaches30.Text & vbTab _
                                 & FrmLienTem.TxtTaches31.Text & vbTab _
-                                & FrmLienTem.TxtTaches32.Text)
+                                & FrmLienTem.TxtTaches32.Text & vbTab _
+                                & FrmLienTem.TxtTaches33.Text)
 
                 End If
 
@@ -239,12 +238,12 @@ Friend Class FrmCBarres
                         If FrmLienTem.TxtTaches27.Text <> C1FGPieces.Item(C1FGPieces.Row, 1) Then
 
                             'Vérifier si le CB existe déjà
-                            C1FGPieces.Item(C1FGPieces.Row, 1) = FrmLienTem.TxtTaches27.Text
                             If CBExisteDeja(FcStr(C1FGPieces.Item(C1FGPieces.Row, 0)), FcStr(FrmLienTem.TxtTaches27.Text)) = True Then 'Ecrire le CB dans la BD
                                 Obj_Res_Dranotra.Message(289, "") 'Ce CB existe déjà
                             Else
                                 ExecuteSQL("update pieces set cbarres=" & FcStr(FrmLienTem.TxtTaches27.Text) _
                                 & " where id_piece=" & FcStr(C1FGPieces.Item(C1FGPieces.Row, 0)))
+                                C1FGPieces.Item(C1FGPieces.Row, 1) = FrmLienTem.TxtTaches27.Text
                             End If
                         End If
 
@@ -435,6 +434,9 @@ Friend Class FrmCBarres
             ' The first label is composed before the first Print call, because PrintPage only
             ' composes again when a row's copies are used up.
             CompositionEtiquette(shNumLigneGrille)
+            ' PrintPage draws from this form's fields, so ImpCB depends on this handler being
+            ' attached, for this print only: Imprimante is shared by every opening of the form.
+            AddHandler Imprimante.PrintPage, AddressOf PrDoc_PrintPage
             Try
                 While iNbEtiqPdePage >= 0 And iCompteur < iNbEtiquettes
                     'déclencher l'impression 
@@ -445,6 +447,7 @@ Friend Class FrmCBarres
             Catch ex As Exception
                 Obj_Res_Dranotra.Message(3, ex.Message)
             End Try
+            RemoveHandler Imprimante.PrintPage, AddressOf PrDoc_PrintPage
         End If
         DsetTemp.Dispose()
     End Sub
@@ -468,6 +471,13 @@ Friend Class FrmCBarres
         Else
             TrouveFonte = New Font(objFont.FontFamily, rH * objFont.Size)
         End If
+        ' Mono sizes text by steps, not in proportion to the font size: the scaled font can come out
+        ' larger than Espace (a line too wide then wraps), so it is reduced until it fits.
+        objFrmt = ObjG.MeasureString(strChaine, TrouveFonte)
+        While objFrmt.Width > Espace.Width + 1 Or objFrmt.Height > Espace.Height + 1
+            TrouveFonte = New Font(objFont.FontFamily, 0.95F * TrouveFonte.Size)
+            objFrmt = ObjG.MeasureString(strChaine, TrouveFonte)
+        End While
 
     End Function
 
@@ -484,6 +494,10 @@ Friend Class FrmCBarres
         centrage.LineAlignment = StringAlignment.Center
         centrage.Alignment = StringAlignment.Center
         e.Graphics.PixelOffsetMode = PixelOffsetMode.HighQuality
+        ' Hundredths of an inch as in the default page unit, but counted in points (0.72 pt each):
+        ' Mono's printer graphics places text in points whatever the page unit.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        e.Graphics.ScaleTransform(0.72F, 0.72F)
         Dim rectTem As Rectangle
 
         'Vérifier si c'est la fin de page 
@@ -603,9 +617,10 @@ Friend Class FrmCBarres
         If e.Button = MouseButtons.Right And C1FGPieces.Row > 0 Then
             'Mettre à jour le menu contectuel
             vgIdPiece_Info = C1FGPieces.Item(C1FGPieces.Row, 0)
+            vgIdElem_Info = C1FGPieces.Item(C1FGPieces.Row, 0)
             vgC1FGPrGrid = C1FGPieces
             vgTitrePrGrid = Me.Text
-            ContextMenuStrip = vgMenuPiece
+            ContextMenuStrip = If(iNatureDesCB = 0, vgMenuPiece, vgMenuEquipement)
 
         End If
     End Sub
