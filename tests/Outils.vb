@@ -1,3 +1,5 @@
+Imports System.Reflection
+Imports MySqlConnector
 Imports System.IO
 
 ''' <summary>Remet la base de données à neuf (db/) avant chaque classe de tests.</summary>
@@ -66,5 +68,59 @@ Friend Module Outils
                                     End Sub)
         Return Function() texte
     End Function
+
+    ''' <summary>Ce que fait la souris : appelle la méthode protégée nom du contrôle.</summary>
+    Sub Protege(ByVal c As Object, ByVal nom As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Première colonne des lignes rendues, jointes par des virgules ; valeurs en paramètres @p0, @p1…</summary>
+    Function Base(ByVal sql As String, ParamArray valeurs() As Object) As String
+        Using cn As New MySqlConnection("Server=127.0.0.1;Port=" & If(Environment.GetEnvironmentVariable("DRANOTRA_DB_PORT"), "3306") & ";User ID=dranotra;Password=dranotra;Database=dranotra")
+            cn.Open()
+            Dim cmd As New MySqlCommand(sql, cn)
+            For i = 0 To valeurs.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valeurs(i))
+            Next
+            Dim lu As New List(Of String)
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    lu.Add(Convert.ToString(r(0)))
+                End While
+            End Using
+            Return String.Join(",", lu)
+        End Using
+    End Function
+
+    ''' <summary>Comme Repondre, pour une boîte que son nom ou le nom de son type désigne.</summary>
+    Sub RepondreA(ByVal nom As String, ByVal action As Action(Of Form))
+        Dim minuterie As New Timer With {.Interval = 100}
+        AddHandler minuterie.Tick,
+            Sub()
+                For Each b As Form In Application.OpenForms
+                    If b.Visible AndAlso (b.Name = nom OrElse b.GetType().Name = nom) Then
+                        minuterie.Stop()
+                        action(b)
+                        Exit For
+                    End If
+                Next
+            End Sub
+        minuterie.Start()
+    End Sub
+
+    ''' <summary>Le prochain dialogue d'ouverture de fichier reçoit chemin comme nom de fichier, puis Ouvrir.</summary>
+    Sub ChoisirFichier(ByVal chemin As String)
+        RepondreA("DialogForm", Sub(d)
+                                    Dim pile As New Stack(Of Control)(d.Controls.Cast(Of Control))
+                                    While pile.Count > 0
+                                        Dim c = pile.Pop()
+                                        If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = chemin
+                                        For Each x As Control In c.Controls
+                                            pile.Push(x)
+                                        Next
+                                    End While
+                                    CType(d.AcceptButton, Button).PerformClick()
+                                End Sub)
+    End Sub
 
 End Module

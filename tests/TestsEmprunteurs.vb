@@ -23,11 +23,6 @@ Public Class TestsEmprunteurs
         End Try
     End Sub
 
-    ''' <summary>Ce que fait la souris : appelle la méthode protégée nom du contrôle.</summary>
-    Private Shared Sub Protege(ByVal c As Object, ByVal nom As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     ''' <summary>Clic sur la ligne de la grille dont la colonne 0 vaut code.</summary>
     Private Shared Sub Ligne(ByVal g As C1FlexGrid, ByVal code As String)
         g.Row = g.FindRow(code, 1, 0, True, True, False)
@@ -42,24 +37,6 @@ Public Class TestsEmprunteurs
 
     Private Shared Function Colonne(ByVal g As C1FlexGrid, ByVal c As Integer) As String
         Return String.Join(",", Enumerable.Range(1, g.Rows.Count - 1).Select(Function(r) g(r, c)))
-    End Function
-
-    ''' <summary>Première colonne des lignes rendues, jointes par des virgules ; valeurs en paramètres @p0, @p1…</summary>
-    Private Shared Function Base(ByVal sql As String, ParamArray valeurs() As Object) As String
-        Using cn As New MySqlConnection("Server=127.0.0.1;Port=" & If(Environment.GetEnvironmentVariable("DRANOTRA_DB_PORT"), "3306") & ";User ID=dranotra;Password=dranotra;Database=dranotra")
-            cn.Open()
-            Dim cmd As New MySqlCommand(sql, cn)
-            For i = 0 To valeurs.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valeurs(i))
-            Next
-            Dim lu As New List(Of String)
-            Using r = cmd.ExecuteReader()
-                While r.Read()
-                    lu.Add(Convert.ToString(r(0)))
-                End While
-            End Using
-            Return String.Join(",", lu)
-        End Using
     End Function
 
     Private Shared Sub Emprunteur(ByVal code As String, ByVal nom As String, Optional ByVal photo As String = Nothing)
@@ -80,37 +57,6 @@ Public Class TestsEmprunteurs
         End Using
         Return chemin
     End Function
-
-    ''' <summary>Comme Repondre, pour une boîte que son nom ou le nom de son type désigne.</summary>
-    Private Shared Sub RepondreA(ByVal nom As String, ByVal action As Action(Of Form))
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each b As Form In Application.OpenForms
-                    If b.Visible AndAlso (b.Name = nom OrElse b.GetType().Name = nom) Then
-                        minuterie.Stop()
-                        action(b)
-                        Exit For
-                    End If
-                Next
-            End Sub
-        minuterie.Start()
-    End Sub
-
-    ''' <summary>Le prochain dialogue d'ouverture de fichier reçoit chemin comme nom de fichier, puis Ouvrir.</summary>
-    Private Shared Sub ChoisirFichier(ByVal chemin As String)
-        RepondreA("DialogForm", Sub(d)
-                                    Dim pile As New Stack(Of Control)(d.Controls.Cast(Of Control))
-                                    While pile.Count > 0
-                                        Dim c = pile.Pop()
-                                        If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = chemin
-                                        For Each x As Control In c.Controls
-                                            pile.Push(x)
-                                        Next
-                                    End While
-                                    CType(d.AcceptButton, Button).PerformClick()
-                                End Sub)
-    End Sub
 
     ''' <summary>Ligne de commande du programme qui montre le fichier (pas xdg-open), arrêté ensuite avec xdg-open ; "" si aucun en 10 s.</summary>
     Private Shared Function Visionneuse(ByVal fichier As String) As String

@@ -63,18 +63,12 @@ Public Class TestsImpression
         ObjImpression.ParamLong = ""
         ObjImpression.Titre = "Liste emprunteurs"
         Dim etat As String = Nothing
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                Dim f As Form = Application.OpenForms("FrmImpression")
-                If f Is Nothing Then Return
-                minuterie.Stop()
-                CType(f.Controls("CmdExporter"), Button).PerformClick()
-                CType(f.Controls("CmdEnvoyer"), Button).PerformClick()
-                etat = f.Controls("LblEtat").Text
-                f.Close()
-            End Sub
-        minuterie.Start()
+        RepondreA("FrmImpression", Sub(f)
+                                       CType(f.Controls("CmdExporter"), Button).PerformClick()
+                                       CType(f.Controls("CmdEnvoyer"), Button).PerformClick()
+                                       etat = f.Controls("LblEtat").Text
+                                       f.Close()
+                                   End Sub)
         Dim nouveaux As String = Path.Combine(Environment.GetEnvironmentVariable("DRANOTRA_SMTP_MAILDIR"), "new")
         Dim avant As Integer = Directory.GetFiles(nouveaux).Length
         ObjImpression.Imprime()

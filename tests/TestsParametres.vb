@@ -26,34 +26,11 @@ Public Class TestsParametres
         p._TlbParam_Button1.PerformClick()
     End Sub
 
-    ''' <summary>Ce que fait la souris : appelle la méthode protégée nom du contrôle.</summary>
-    Private Shared Sub Protege(ByVal c As Object, ByVal nom As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     ''' <summary>Clic sur la ligne n de la liste déroulante du TextDropList.</summary>
     Private Shared Sub Choisir(ByVal dl As TextDropList.TextDropList, ByVal n As Integer)
         dl.Focus()
         dl.GetType().GetMethod("Choisir", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dl, {n})
     End Sub
-
-    ''' <summary>Première colonne des lignes rendues, jointes par des virgules ; valeurs en paramètres @p0, @p1…</summary>
-    Private Shared Function Base(ByVal sql As String, ParamArray valeurs() As Object) As String
-        Using cn As New MySqlConnection("Server=127.0.0.1;Port=" & If(Environment.GetEnvironmentVariable("DRANOTRA_DB_PORT"), "3306") & ";User ID=dranotra;Password=dranotra;Database=dranotra")
-            cn.Open()
-            Dim cmd As New MySqlCommand(sql, cn)
-            For i = 0 To valeurs.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valeurs(i))
-            Next
-            Dim lu As New List(Of String)
-            Using r = cmd.ExecuteReader()
-                While r.Read()
-                    lu.Add(Convert.ToString(r(0)))
-                End While
-            End Using
-            Return String.Join(",", lu)
-        End Using
-    End Function
 
     Private Shared Function Arbre(ByVal t As TreeView) As String
         Return String.Join(" ", t.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text & "(" & String.Join(",", n.Nodes.Cast(Of TreeNode).Select(Function(x) x.Text)) & ")"))

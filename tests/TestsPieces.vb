@@ -64,37 +64,6 @@ Public Class TestsPieces
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ' Comme Repondre, pour une boîte que son nom ou le nom de son type désigne
-    Private Shared Sub RepondreA(ByVal nom As String, ByVal action As Action(Of Form))
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each b As Form In Application.OpenForms
-                    If b.Visible AndAlso (b.Name = nom OrElse b.GetType().Name = nom) Then
-                        minuterie.Stop()
-                        action(b)
-                        Exit For
-                    End If
-                Next
-            End Sub
-        minuterie.Start()
-    End Sub
-
-    ' Le prochain dialogue d'ouverture de fichier reçoit chemin, puis Ouvrir
-    Private Shared Sub ChoisirFichier(ByVal chemin As String)
-        RepondreA("DialogForm", Sub(d)
-                                    Dim pile As New Stack(Of Control)(d.Controls.Cast(Of Control))
-                                    While pile.Count > 0
-                                        Dim c = pile.Pop()
-                                        If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = chemin
-                                        For Each x As Control In c.Controls
-                                            pile.Push(x)
-                                        Next
-                                    End While
-                                    CType(d.AcceptButton, Button).PerformClick()
-                                End Sub)
-    End Sub
-
     ' Clic droit sur la ligne de la grille dont la colonne 0 vaut code
     Private Shared Sub ClicDroit(ByVal g As C1.Win.C1FlexGrid.C1FlexGrid, ByVal code As String)
         Dim r = g.FindRow(code, 1, 0, True, True, False)
