@@ -497,7 +497,7 @@ Friend Class FrmCBarres
         ' Hundredths of an inch as in the default page unit, but counted in points (0.72 pt each):
         ' Mono's printer graphics places text in points whatever the page unit.
         e.Graphics.PageUnit = GraphicsUnit.Point
-        e.Graphics.ScaleTransform(0.72F, 0.72F)
+        e.Graphics.Transform = New Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         Dim rectTem As Rectangle
 
         'Vérifier si c'est la fin de page 
