@@ -123,4 +123,35 @@ Friend Module Outils
                                 End Sub)
     End Sub
 
+    ' Dossier où l'imprimante PDF (cups-pdf) écrit : Out de /etc/cups/cups-pdf.conf, ${HOME}/PDF d'ordinaire
+    Public Function DossierPdf() As String
+        Dim sortie As String = File.ReadAllLines("/etc/cups/cups-pdf.conf").Select(Function(l) l.Trim()).Where(Function(l) l.StartsWith("Out ")).Select(Function(l) l.Substring(4).Trim()).DefaultIfEmpty("${HOME}/PDF").Last()
+        Return sortie.Replace("${HOME}", Environment.GetEnvironmentVariable("HOME"))
+    End Function
+
+    Public Function Executer(ByVal programme As String, ByVal arguments As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo(programme, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim texte As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return texte
+    End Function
+
+    ' Le PDF nouveau (absent de avant) qui contient le texte attendu, dès que l'imprimante l'a écrit
+    Public Function PdfImprime(ByVal avant As String(), ByVal attendu As String) As String
+        For essai As Integer = 1 To 120
+            If Directory.Exists(DossierPdf()) Then
+                For Each pdf As String In Directory.GetFiles(DossierPdf(), "*.pdf").Except(avant)
+                    If Executer("pdftotext", """" & pdf & """ -").Contains(attendu) Then Return pdf
+                Next
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Throw New Exception("aucun PDF imprimé avec " & attendu)
+    End Function
+
+    Public Function PdfsPresents() As String()
+        If Not Directory.Exists(DossierPdf()) Then Return New String() {}
+        Return Directory.GetFiles(DossierPdf(), "*.pdf")
+    End Function
+
 End Module

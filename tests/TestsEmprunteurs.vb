@@ -179,9 +179,13 @@ Public Class TestsEmprunteurs
         Emprunteur("IM1", "Imprimé")
         Emprunteur("IM2", "Autre")
         Dim fichier As String = Nothing
+        Dim avant() As String = PdfsPresents()
         RepondreA("FrmImpression", Sub(i)
                                        CType(i.Controls("CmdExporter"), Button).PerformClick()
                                        fichier = i.Controls("LblEtat").Text
+                                       ' Imprimer, puis OK dans le dialogue d'impression (imprimante PDF par défaut)
+                                       RepondreA("DialogForm", Sub(d) CType(d.AcceptButton, Button).PerformClick())
+                                       CType(i.Controls("CmdImprimer"), Button).PerformClick()
                                        i.Close()
                                    End Sub)
         Emprunteurs("IM1", Sub(f) f.TlbMenuElements.Items(8).PerformClick())
@@ -189,6 +193,7 @@ Public Class TestsEmprunteurs
         Assert.Equal(LireChaine(269), lignes(0))
         Assert.Equal(3, lignes.Length)
         Assert.StartsWith("IM1" & vbTab & "Imprimé", lignes(2))
+        Assert.Contains("Imprimé", Executer("pdftotext", """" & PdfImprime(avant, "IM1") & """ -"))
     End Sub
 
     <Fact>

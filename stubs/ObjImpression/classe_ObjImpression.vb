@@ -237,6 +237,12 @@ Namespace Global.Avetech_ObjImpression64
                 Sub(s As Object, e As PrintPageEventArgs)
                     Dim g As Graphics = e.Graphics
                     Dim zone As Rectangle = e.MarginBounds
+                    ' Mono's printer graphics places text in points whatever the page unit: on paper the page is laid out
+                    ' in points (0.72 to a hundredth of an inch); the preview keeps the default unit, which it draws right.
+                    If Not doc.PrintController.IsPreview Then
+                        g.PageUnit = GraphicsUnit.Point
+                        zone = Rectangle.Round(New RectangleF(zone.X * 0.72F, zone.Y * 0.72F, zone.Width * 0.72F, zone.Height * 0.72F))
+                    End If
                     Using fTitre As New Font("Arial", 14, FontStyle.Bold), fTexte As New Font("Arial", 8), fGras As New Font("Arial", 8, FontStyle.Bold)
                         Dim y As Single = zone.Top
                         Dim h As Single = fTexte.GetHeight(g)
