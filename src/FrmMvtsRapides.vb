@@ -70,6 +70,7 @@ Friend Class FrmMvtsRapides
 		CmdVA0.Enabled = False
 		
 		If shTypeMvtRapide = 1 Then
+			TabCMvt.SelectedTab = TabPage2
 			TabCMvt.TabPages.Remove(TabPage1)
 			CmdVA0.Visible = False
 			CmdVA1.Visible = False

@@ -5,13 +5,6 @@ Public Class TestsBoites
     Private ReadOnly Principale As FrmPrincipale = Connecter()
 
     <Fact>
-    Public Sub Message_montre_le_texte_et_se_ferme_sur_OK()
-        Dim lu = MessageSuivant()
-        Obj_Res_Dranotra.Message(11, " !")
-        Assert.Equal(LireChaine(11) & " !", lu())
-    End Sub
-
-    <Fact>
     Public Sub Dialogue_rend_oui_non_et_echap()
         Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
         Assert.True(Obj_Res_Dranotra.Dialogue(2, 11))

@@ -195,26 +195,6 @@ Public Class TestsParametres
         Assert.True(actives)
     End Sub
 
-    <Fact>
-    Public Sub Adresse_de_magasin_choisie()
-        Base("insert into magasins values(@p0)", "C1")
-        Base("insert into emplacements values(@p0,@p1)", "C1", "C01")
-        Dim choix As New List(Of String)
-        For Each cle In {"C1/C1C01", "C1"}
-            Dim chemin = cle.Split("/"c)
-            vgParamMagAdr = 0
-            Dim f As New FrmChoixAdrMag
-            Repondre(Of FrmChoixAdrMag)(Sub(c)
-                                            Dim n = c.TRVMagasins.Nodes(chemin(0))
-                                            c.TRVMagasins.SelectedNode = If(chemin.Length > 1, n.Nodes(chemin(1)), n)
-                                            c.CmdVA0.PerformClick()
-                                        End Sub)
-            f.ShowDialog()
-            choix.Add(RetourValide & " " & vgIdMagasin & "/" & vgIdAdresse)
-        Next
-        Assert.Equal({"True C1/C01", "True C1/*"}, choix)
-    End Sub
-
     '------------------------------------------------------------------ propriétaires
 
     <Fact>

@@ -231,6 +231,35 @@ Public Class TestsPrets
     End Sub
 
     <Fact>
+    Public Sub Adresse_de_magasin_choisie()
+        ExecuteSQL("insert into magasins values('C1')")
+        ExecuteSQL("insert into emplacements values('C1','C01')")
+        ExecuteSQL("update pieces set idmag='C1', idempl=if(id_piece='P48','C01',null) where id_piece in ('P47','P48')")
+        PretEnBase("PA-A", "DUPONT", Today.AddDays(20), Today.AddDays(21), 0)
+        Dim g As FrmGestionPrets = Gestion("PA-A")
+        Dim vu As New List(Of String)
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     Repondre(Of FrmSortiePiecesPret)(Sub(s)
+                                                                          For Each cle In {"C1/C1C01", "C1"}
+                                                                              Dim chemin = cle.Split("/"c)
+                                                                              Repondre(Of FrmChoixAdrMag)(Sub(m)
+                                                                                                              Dim n = m.TRVMagasins.Nodes(chemin(0))
+                                                                                                              m.TRVMagasins.SelectedNode = If(chemin.Length > 1, n.Nodes(chemin(1)), n)
+                                                                                                              m.CmdVA0.PerformClick()
+                                                                                                          End Sub)
+                                                                              s.CmdMag.PerformClick()
+                                                                              vu.Add(s.TxtMag0.Text & "/" & s.TxtMag1.Text & " " & String.Join(",", Enumerable.Range(1, s.C1FGGene.Rows.Count - 1).Select(Function(r) CStr(s.C1FGGene(r, 0)))))
+                                                                          Next
+                                                                          s._TlbLignes_Button1.PerformClick()
+                                                                      End Sub)
+                                     c.CmdVa0.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button3.PerformClick()
+        g.Close()
+        Assert.Equal({"C1/C01 P48", "C1/* P47,P48"}, vu)
+    End Sub
+
+    <Fact>
     Public Sub Supprimer_un_pret_prevu_mais_pas_un_pret_sorti()
         PretEnBase("PS-A", "MARTIN", Today.AddDays(3), Today.AddDays(4), 0, "P15", "P16")
         PretEnBase("PS-B", "MARTIN", Today, Today.AddDays(4), 1, "P17")
@@ -556,14 +585,18 @@ Public Class TestsPrets
         Assert.Equal(2L, Lire("select count(*) from lignes_prets where num_pr='" & numero & "' and etat=1"))
         Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P31'"))
 
+        Dim champVu As Boolean
         Repondre(Of FrmMvtsRapides)(Sub(m)
+                                        champVu = m.TxtRetour0.Visible
                                         Scanner(m.TxtRetour0, "00030")
                                         m.CmdVA2.PerformClick()
                                         m._TlbLignes_Button1.PerformClick()
                                     End Sub)
         Principale.cmdRetours.PerformClick()
+        Assert.True(champVu)
         Assert.Equal(1S, LireEtatPret(numero))
         Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P30'"))
+        Assert.Equal(2S, Lire("select etat from lignes_prets where id_piece='P30'"))
         Dim g As FrmGestionPrets = Gestion()
         Repondre(Of FrmMvtsRapides)(Sub(m)
                                         m.TabCMvt.SelectedIndex = 1

@@ -162,7 +162,7 @@ Public Class TestsRelances
     Public Sub Reponse_enregistree_puis_refusee_une_seconde_fois()
         Pret("R-REP", "DURAND")
         Sql("insert into relances values('R-REP','2026-03-02 10:15:30','DURAND',0,0,0,'Rappel',null,'Merci de rendre','marc.durand@exemple.test',null)")
-        Dim relance As String = "", affichee As String = "", refus As String = "", modifiable As Boolean
+        Dim relance As String = "", affichee As String = "", refus As String = "", modifiable As Boolean = True
         SurRelances("R-REP", Sub(r)
                                  Repondre(Of FrmCreaRelance)(Sub(c)
                                                                  relance = c.TxtRel1.Text & "|" & c.TxtRel3.Text
