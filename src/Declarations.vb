@@ -164,6 +164,14 @@ Module Declarations
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Public vgParamMagAdr As Short 'Gestion des paramètres Magasin / Adresse
 
+    ''' <summary>
+    ''' Mono's shell execute never hands a file or a link on (its fall-back to xdg-open gives up), so
+    ''' callers start xdg-open with this single argument: the target quoted for its command line.
+    ''' </summary>
+    Public Function ArgumentXdgOpen(ByVal strCible As String) As String
+        Return """" & strCible.Replace("\", "\\").Replace("""", "\""") & """"
+    End Function
+
     '#################################################################################
     Public Function PreparePapier(ByRef objDataSet As DataSet) As Boolean
 

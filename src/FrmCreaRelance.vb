@@ -122,8 +122,7 @@ Friend Class FrmCreaRelance
      strObjMessagerie = strObjMessagerie & ObjImpression.StructMessagerie.PhraseSujet & TxtRel2.Text & ObjImpression.StructMessagerie.PhraseCorps & TxtRel3.Text
      Try
 
-       ' Mono's shell execute never hands a link on (its fall-back to xdg-open gives up), so xdg-open gets it quoted.
-       System.Diagnostics.Process.Start("xdg-open", """" & strObjMessagerie.Replace("\", "\\").Replace("""", "\""") & """")
+       System.Diagnostics.Process.Start("xdg-open", ArgumentXdgOpen(strObjMessagerie))
 
        Return True
      Catch ex As Exception

@@ -603,8 +603,7 @@ Friend Class FrmPrincipale
                 pInfo.CreateNoWindow = True
                 pInfo.WindowStyle = ProcessWindowStyle.Normal
                 'UPGRADE_WARNING: Impossible de résoudre la propriété par défaut de l'objet DSDernPhoto.Tables().Rows(). Cliquez ici pour plus d'informations.
-                ' Mono's shell execute never hands a file on (its fall-back to xdg-open gives up), so xdg-open gets it quoted.
-                pInfo.FileName = "xdg-open" : pInfo.Arguments = """" & CStr(DSDernPhoto.Tables(0).Rows(0).Item(0)).Replace("\", "\\").Replace("""", "\""") & """"
+                pInfo.FileName = "xdg-open" : pInfo.Arguments = ArgumentXdgOpen(DSDernPhoto.Tables(0).Rows(0).Item(0))
                 pInfo.UseShellExecute = True
                 'Démarre le processus explorer.exe.
                 System.Diagnostics.Process.Start(pInfo)
@@ -643,8 +642,7 @@ Friend Class FrmPrincipale
                 pInfo.CreateNoWindow = True
                 pInfo.WindowStyle = ProcessWindowStyle.Normal
                 'UPGRADE_WARNING: Impossible de résoudre la propriété par défaut de l'objet DSDernPhoto.Tables().Rows(). Cliquez ici pour plus d'informations.
-                ' Mono's shell execute never hands a file on (its fall-back to xdg-open gives up), so xdg-open gets it quoted.
-                pInfo.FileName = "xdg-open" : pInfo.Arguments = """" & CStr(DSDernPhoto.Tables(0).Rows(0).Item(0)).Replace("\", "\\").Replace("""", "\""") & """"
+                pInfo.FileName = "xdg-open" : pInfo.Arguments = ArgumentXdgOpen(DSDernPhoto.Tables(0).Rows(0).Item(0))
                 pInfo.UseShellExecute = True
                 'Démarre le processus explorer.exe.
                 System.Diagnostics.Process.Start(pInfo)
