@@ -44,19 +44,7 @@ Friend Module Outils
     ''' l'action reçoit la boîte (remplir un champ, cliquer un bouton).
     ''' </summary>
     Public Sub Repondre(Of T As Form)(ByVal action As Action(Of T))
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms
-                    If TypeOf f Is T AndAlso f.Visible Then
-                        minuterie.Stop()
-                        minuterie.Dispose()
-                        action(DirectCast(f, T))
-                        Exit For
-                    End If
-                Next
-            End Sub
-        minuterie.Start()
+        Attendre(Function(f) TypeOf f Is T, Sub(f) action(DirectCast(f, T)))
     End Sub
 
     ''' <summary>Texte lu dans la dernière boîte de message montrée, rendu par MessageSuivant.</summary>
@@ -94,13 +82,19 @@ Friend Module Outils
 
     ''' <summary>Comme Repondre, pour une boîte que son nom ou le nom de son type désigne.</summary>
     Sub RepondreA(ByVal nom As String, ByVal action As Action(Of Form))
+        Attendre(Function(b) b.Name = nom OrElse b.GetType().Name = nom, action)
+    End Sub
+
+    ''' <summary>Toutes les 100 ms, la première fenêtre visible que voulue accepte est passée à action, une fois.</summary>
+    Private Sub Attendre(ByVal voulue As Func(Of Form, Boolean), ByVal action As Action(Of Form))
         Dim minuterie As New Timer With {.Interval = 100}
         AddHandler minuterie.Tick,
             Sub()
-                For Each b As Form In Application.OpenForms
-                    If b.Visible AndAlso (b.Name = nom OrElse b.GetType().Name = nom) Then
+                For Each f As Form In Application.OpenForms
+                    If f.Visible AndAlso voulue(f) Then
                         minuterie.Stop()
-                        action(b)
+                        minuterie.Dispose()
+                        action(f)
                         Exit For
                     End If
                 Next
@@ -152,6 +146,56 @@ Friend Module Outils
     Public Function PdfsPresents() As String()
         If Not Directory.Exists(DossierPdf()) Then Return New String() {}
         Return Directory.GetFiles(DossierPdf(), "*.pdf")
+    End Function
+
+    ''' <summary>
+    ''' Ouvre l'Administration depuis la barre d'outils, double-clique sur l'entrée cle et traite la
+    ''' fenêtre modale qu'elle ouvre avec action ; la fenêtre est refermée ensuite dans tous les cas.
+    ''' </summary>
+    Public Sub Lancer(Of T As Form)(ByVal principale As FrmPrincipale, ByVal cle As String, ByVal action As Action(Of T))
+        Dim erreur As Exception = Nothing
+        Dim vue As Boolean = False
+        Repondre(Of T)(Sub(f)
+                           vue = True
+                           Try
+                               action(f)
+                           Catch ex As Exception
+                               erreur = ex
+                           Finally
+                               f.Close()
+                           End Try
+                       End Sub)
+        principale.TSBAdm.PerformClick()
+        Dim adm As FrmAdministration = Application.OpenForms.OfType(Of FrmAdministration)().Last()
+        adm.LstvAdmin.FocusedItem = adm.LstvAdmin.Items(cle)
+        Protege(adm.LstvAdmin, "OnDoubleClick", EventArgs.Empty)
+        adm.But_Admin0.PerformClick()
+        Assert.True(vue, cle & " n'a rien ouvert")
+        If erreur IsNot Nothing Then Throw New Exception(cle, erreur)
+    End Sub
+
+    ''' <summary>Ligne de commande du programme qui montre le fichier (pas xdg-open), arrêté ensuite avec xdg-open ; "" si aucun en 10 s.</summary>
+    Public Function Visionneuse(ByVal fichier As String) As String
+        For essai = 1 To 100
+            Dim lances As New Dictionary(Of Integer, String)
+            For Each d In Directory.GetDirectories("/proc").Where(Function(x) Path.GetFileName(x).All(AddressOf Char.IsDigit))
+                Try
+                    Dim ligne = File.ReadAllText(Path.Combine(d, "cmdline")).Replace(ControlChars.NullChar, " ")
+                    If ligne.Contains(fichier) Then lances(CInt(Path.GetFileName(d))) = ligne
+                Catch ex As IOException
+                End Try
+            Next
+            Dim vue = lances.Values.FirstOrDefault(Function(l) Not l.Contains("xdg-open"))
+            If vue IsNot Nothing Then
+                ' xdg-open d'abord, pour qu'il ne signale pas la fin de la visionneuse
+                For Each p In lances.OrderBy(Function(x) x.Value = vue)
+                    Process.GetProcessById(p.Key).Kill()
+                Next
+                Return vue
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
     End Function
 
 End Module

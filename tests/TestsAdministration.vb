@@ -8,32 +8,6 @@ Public Class TestsAdministration
 
     Private ReadOnly Principale As FrmPrincipale = Connecter()
 
-    ''' <summary>
-    ''' Ouvre l'Administration depuis la barre d'outils, double-clique sur l'entrée cle et traite la
-    ''' fenêtre modale qu'elle ouvre avec action ; la fenêtre est refermée ensuite dans tous les cas.
-    ''' </summary>
-    Private Sub Lancer(Of T As Form)(ByVal cle As String, ByVal action As Action(Of T))
-        Dim erreur As Exception = Nothing
-        Dim vue As Boolean = False
-        Repondre(Of T)(Sub(f)
-                           vue = True
-                           Try
-                               action(f)
-                           Catch ex As Exception
-                               erreur = ex
-                           Finally
-                               f.Close()
-                           End Try
-                       End Sub)
-        Principale.TSBAdm.PerformClick()
-        Dim adm As FrmAdministration = Application.OpenForms.OfType(Of FrmAdministration)().Last()
-        adm.LstvAdmin.FocusedItem = adm.LstvAdmin.Items(cle)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(adm.LstvAdmin, New Object() {EventArgs.Empty})
-        adm.But_Admin0.PerformClick()
-        Assert.True(vue, cle & " n'a rien ouvert")
-        If erreur IsNot Nothing Then Throw New Exception(cle, erreur)
-    End Sub
-
     Private Function Valeur(ByVal sql As String) As Object
         Dim ds As DataSet = Nothing
         OuvrirDataSet(sql, ds)
@@ -48,21 +22,6 @@ Public Class TestsAdministration
         item.Selected = True
     End Sub
 
-    ' Répond au sélecteur de fichiers comme un utilisateur : le chemin tapé dans le nom de fichier, puis Ouvrir.
-    Private Sub ChoisirFichier(ByVal chemin As String)
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(g) g.Visible AndAlso g.GetType().Name = "DialogForm")
-                If d Is Nothing Then Return
-                minuterie.Stop()
-                minuterie.Dispose()
-                d.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = chemin
-                CType(d.AcceptButton, Button).PerformClick()
-            End Sub
-        minuterie.Start()
-    End Sub
-
     <Fact>
     Public Sub A0_base_de_donnees_reecrit_Dranotra_ini()
         Dim ini As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dranotra.ini")
@@ -70,7 +29,7 @@ Public Class TestsAdministration
         Dim globales() As String = {vgNomBdD, vgNomServeur, vgUserBdD, vgPasswBdD}
         Dim serveurVu As String = Nothing
         Try
-            Lancer(Of FrmAdminBDD)("A0", Sub(f)
+            Lancer(Of FrmAdminBDD)(Principale, "A0", Sub(f)
                                              serveurVu = f.TxtBdd1.Text
                                              f._TlbDElem_Button1.PerformClick()
                                              f.TxtBdd0.Text = "dranotra2"
@@ -104,7 +63,7 @@ Public Class TestsAdministration
         ExecuteSQL("insert into lignes_prets (num_pr, nl_pr, id_piece, etat, dd_pr_dem, dr_pr_dem) values('PR1', 1, 'P1', 2, '2020-01-10', '2020-01-20')")
         ExecuteSQL("insert into mvts_pieces (id_piece, date_ev, typemvt) values('P1', '2020-01-10', 1), ('P1', '2024-06-01', 1)")
         Dim lu As Func(Of String) = Nothing
-        Lancer(Of FrmPurge)("A1", Sub(f)
+        Lancer(Of FrmPurge)(Principale, "A1", Sub(f)
                                       f.TxtBdd0.Text = "01/01/2023"
                                       Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
                                       lu = MessageSuivant()
@@ -119,7 +78,7 @@ Public Class TestsAdministration
         ' date postérieure est demandée puis purgée.
         Dim dateVue As String = Nothing
         Dim demandes As New List(Of String)
-        Lancer(Of FrmPurge)("A1", Sub(f)
+        Lancer(Of FrmPurge)(Principale, "A1", Sub(f)
                                       dateVue = f.TxtBdd0.Text
                                       Repondre(Of FrmDialogueRes)(Sub(d)
                                                                       demandes.Add(f.TxtBdd0.Text)
@@ -142,7 +101,7 @@ Public Class TestsAdministration
         Dim cochees As New List(Of Integer)
         Dim enBase As New List(Of String)
         For Each methode As Integer In {1, 2, 3, 0}
-            Lancer(Of FrmConfigMail)("A2", Sub(f)
+            Lancer(Of FrmConfigMail)(Principale, "A2", Sub(f)
                                                Dim bouton = Function(i As Integer) CType(f.Controls.Find("RdbMethMess" & i, True)(0), RadioButton)
                                                cochees.Add(Enumerable.Range(0, 4).First(Function(i) bouton(i).Checked))
                                                f._TlbDElem_Button1.PerformClick()
@@ -166,7 +125,7 @@ Public Class TestsAdministration
     <Fact>
     Public Sub A3_utilisateur_cree_connecte_modifie_supprime()
         Dim liste As String = Nothing
-        Lancer(Of FrmUtilisateurs)("A3", Sub(f)
+        Lancer(Of FrmUtilisateurs)(Principale, "A3", Sub(f)
                                              f.TlbUtil_Button1.PerformClick()
                                              f.txtLogin.Text = "jdupont"
                                              f.TxtUtil0.Text = "Dupont"
@@ -186,7 +145,7 @@ Public Class TestsAdministration
         p.Close()
         ' Compte de l'annuaire avec son domaine, puis suppression.
         Dim loginVu As String = Nothing
-        Lancer(Of FrmUtilisateurs)("A3", Sub(f)
+        Lancer(Of FrmUtilisateurs)(Principale, "A3", Sub(f)
                                              Choisir(f.LstvUtil, "DUPONT")
                                              loginVu = f.txtLogin.Text
                                              f.TlbUtil_Button2.PerformClick()
@@ -197,7 +156,7 @@ Public Class TestsAdministration
                                          End Sub)
         Assert.Equal("jdupont", loginVu)
         Assert.Equal("*DUPONT|*|0|dranotra.local", Valeur("select concat_ws('|', id_util, mdp, util_local, domaine) from utilisateurs where nom='DUPONT'"))
-        Lancer(Of FrmUtilisateurs)("A3", Sub(f)
+        Lancer(Of FrmUtilisateurs)(Principale, "A3", Sub(f)
                                              Choisir(f.LstvUtil, "DUPONT")
                                              Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
                                              f.TlbUtil_Button3.PerformClick()
@@ -210,7 +169,7 @@ Public Class TestsAdministration
     <Fact>
     Public Sub A3_doublon_champ_vide_et_dernier_utilisateur_refuses()
         Dim doublon As String = Nothing, vide As String = Nothing
-        Lancer(Of FrmUtilisateurs)("A3", Sub(f)
+        Lancer(Of FrmUtilisateurs)(Principale, "A3", Sub(f)
                                              f.TlbUtil_Button1.PerformClick()
                                              f.txtLogin.Text = "admin2"
                                              f.TxtUtil0.Text = "Admin"
@@ -235,7 +194,7 @@ Public Class TestsAdministration
     <Fact>
     Public Sub A4_numerotation_des_codes_barres_et_texte_de_relance()
         Dim apresAnnulation As Boolean = True
-        Lancer(Of FrmAutresConfig)("A4", Sub(f)
+        Lancer(Of FrmAutresConfig)(Principale, "A4", Sub(f)
                                              f._TlbDElem_Button1.PerformClick()
                                              f.ChkCodesBarres.Checked = True
                                              f.CmdVA1.PerformClick()
@@ -246,7 +205,7 @@ Public Class TestsAdministration
                                              f.CmdVA0.PerformClick()
                                          End Sub)
         Dim vu As String = Nothing
-        Lancer(Of FrmAutresConfig)("A4", Sub(f) vu = f.ChkCodesBarres.Checked & "|" & f.TxtParam1.Text)
+        Lancer(Of FrmAutresConfig)(Principale, "A4", Sub(f) vu = f.ChkCodesBarres.Checked & "|" & f.TxtParam1.Text)
         Assert.False(apresAnnulation)
         Assert.Equal("True|Merci de rendre le matériel.", vu)
         Assert.Equal("1|Merci de rendre le matériel.", Valeur("select concat_ws('|', imal, texterel1) from configuration"))
@@ -257,7 +216,7 @@ Public Class TestsAdministration
     Public Sub A5_modeles_d_etiquettes_listes()
         ExecuteSQL("insert into mod_cb values('Planche A4', 0, 0, 1, 0, 8, 3, 70, 37, 5, 5, 0, 0, 10, 1, 1, 0, 0, 0, 0)")
         Dim vu As String = Nothing
-        Lancer(Of FrmModCB)("A5", Sub(f) vu = f.LstvCB.Items(0).Text & "|" & f.TxtCB0.Text & "|" & f.TxtCB2.Text & "|" & f.CboPapier.Text)
+        Lancer(Of FrmModCB)(Principale, "A5", Sub(f) vu = f.LstvCB.Items(0).Text & "|" & f.TxtCB0.Text & "|" & f.TxtCB2.Text & "|" & f.CboPapier.Text)
         Assert.Equal("Planche A4|Planche A4|8|A4 (210x297)", vu)
     End Sub
 
@@ -266,7 +225,7 @@ Public Class TestsAdministration
         Dim chemin As String = Path.Combine(Path.GetTempPath(), "pret9.rpt")
         File.WriteAllText(chemin, "")
         Dim fichierVu As String = Nothing, apresCreation As String = Nothing, apresModif As String = Nothing, restants As Integer = -1
-        Lancer(Of FrmModeles)("A6", Sub(f)
+        Lancer(Of FrmModeles)(Principale, "A6", Sub(f)
                                         f.TrvModImp.SelectedNode = f.TrvModImp.Nodes("MNU1")
                                         f.TlbUtil_Button1.PerformClick()
                                         f.TxtModImp0.Text = "Fiche de prêt"
@@ -296,7 +255,7 @@ Public Class TestsAdministration
     Public Sub A6_nom_vide_et_doublon_refuses()
         ExecuteSQL("insert into modeles_imp values('Inventaire', 'inventaire.rpt', 2)")
         Dim vide As String = Nothing, doublon As String = Nothing, categorie As String = Nothing
-        Lancer(Of FrmModeles)("A6", Sub(f)
+        Lancer(Of FrmModeles)(Principale, "A6", Sub(f)
                                         Dim noeud = f.TrvModImp.Nodes.Find("Inventaire", True)(0)
                                         categorie = noeud.Parent.Name
                                         f.TrvModImp.SelectedNode = noeud

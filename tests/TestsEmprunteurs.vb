@@ -58,30 +58,6 @@ Public Class TestsEmprunteurs
         Return chemin
     End Function
 
-    ''' <summary>Ligne de commande du programme qui montre le fichier (pas xdg-open), arrêté ensuite avec xdg-open ; "" si aucun en 10 s.</summary>
-    Private Shared Function Visionneuse(ByVal fichier As String) As String
-        For essai = 1 To 100
-            Dim lances As New Dictionary(Of Integer, String)
-            For Each d In Directory.GetDirectories("/proc").Where(Function(x) Path.GetFileName(x).All(AddressOf Char.IsDigit))
-                Try
-                    Dim ligne = File.ReadAllText(Path.Combine(d, "cmdline")).Replace(ControlChars.NullChar, " ")
-                    If ligne.Contains(fichier) Then lances(CInt(Path.GetFileName(d))) = ligne
-                Catch ex As IOException
-                End Try
-            Next
-            Dim vue = lances.Values.FirstOrDefault(Function(l) Not l.Contains("xdg-open"))
-            If vue IsNot Nothing Then
-                ' xdg-open d'abord, pour qu'il ne signale pas la fin de la visionneuse
-                For Each p In lances.OrderBy(Function(x) x.Value = vue)
-                    Process.GetProcessById(p.Key).Kill()
-                Next
-                Return vue
-            End If
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
-    End Function
-
     '------------------------------------------------------------------ FrmEmprunteurs
 
     <Fact>

@@ -36,26 +36,6 @@ Public Class TestsEtiquettes
         Return ds.Tables(0).Rows(0).Item(0)
     End Function
 
-    ' FrmModCB ouvert comme l'utilisateur : Administration, double-clic sur l'entrée A5
-    Private Sub OuvrirModeles(ByVal action As Action(Of FrmModCB))
-        Dim erreur As Exception = Nothing
-        Repondre(Of FrmModCB)(Sub(f)
-                                  Try
-                                      action(f)
-                                  Catch ex As Exception
-                                      erreur = ex
-                                  Finally
-                                      f.Close()
-                                  End Try
-                              End Sub)
-        Principale.TSBAdm.PerformClick()
-        Dim adm As FrmAdministration = Application.OpenForms.OfType(Of FrmAdministration)().Last()
-        adm.LstvAdmin.FocusedItem = adm.LstvAdmin.Items("A5")
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(adm.LstvAdmin, New Object() {EventArgs.Empty})
-        adm.But_Admin0.PerformClick()
-        If erreur IsNot Nothing Then Throw New Exception("FrmModCB", erreur)
-    End Sub
-
     ' FrmCBarres ouvert par le bouton Étiquettes de FrmPieces (0) ou de FrmEmprunteurs (1) ; rend False
     ' quand la fenêtre ne s'est pas montrée
     Private Function OuvrirEtiquettes(ByVal nature As Integer, ByVal action As Action(Of FrmCBarres)) As Boolean
@@ -146,7 +126,7 @@ Public Class TestsEtiquettes
     Public Sub Modele_cree_modifie_apercu_et_supprime()
         Dim libelles As String = Nothing, apresCreation As String = Nothing, apresModif As Decimal, restants As Integer = -1
         Dim etiquette As ctlCB_Dranotra.Etiquette, titrePlanche As String = Nothing
-        OuvrirModeles(Sub(f)
+        Lancer(Of FrmModCB)(Principale, "A5", Sub(f)
                           libelles = f.LblCB3.Text & "|" & f.LblCB8.Text & "|" & f.LblCB11.Text
                           f.TlbCB_Button1.PerformClick()
                           f.TxtCB0.Text = "etiq"
@@ -201,7 +181,7 @@ Public Class TestsEtiquettes
     Public Sub Modele_refuse_une_saisie_non_numerique_ou_un_code_existant()
         ExecuteSQL(Modele)
         Dim messages As New List(Of String)
-        OuvrirModeles(Sub(f)
+        Lancer(Of FrmModCB)(Principale, "A5", Sub(f)
                           f.TlbCB_Button1.PerformClick()
                           f.TxtCB0.Text = "AUTRE"
                           f.TxtCB2.Text = "huit"
@@ -275,7 +255,7 @@ Public Class TestsEtiquettes
                                             lignes = String.Join("|", Enumerable.Range(1, f.C1FGPieces.Rows.Count - 1).Select(Function(r) f.C1FGPieces.Item(r, 0) & " " & f.C1FGPieces.Item(r, 3)))
                                             ' Clic droit sur un emprunteur : le menu des emprunteurs, pas celui des pièces
                                             f.C1FGPieces.Row = 2
-                                            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.C1FGPieces, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                                            Protege(f.C1FGPieces, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
                                             menu = f.ContextMenuStrip
                                             Repondre(Of FrmCBAperPap)(Sub(p) p.Close())
                                             Repondre(Of FrmCBAperCodeBarres)(Sub(a)

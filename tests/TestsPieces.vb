@@ -59,39 +59,11 @@ Public Class TestsPieces
         Application.DoEvents()
     End Sub
 
-    ' Un clic de souris sur un contrôle sans PerformClick (case à cocher)
-    Private Shared Sub Cliquer(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' Clic droit sur la ligne de la grille dont la colonne 0 vaut code
     Private Shared Sub ClicDroit(ByVal g As C1.Win.C1FlexGrid.C1FlexGrid, ByVal code As String)
         Dim r = g.FindRow(code, 1, 0, True, True, False)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New MouseEventArgs(MouseButtons.Right, 1, 5, g.Rows.DefaultSize * r + 2, 0)})
+        Protege(g, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, g.Rows.DefaultSize * r + 2, 0))
     End Sub
-
-    ' Ligne de commande du programme qui montre le fichier (pas xdg-open), arrêté ensuite ; "" si aucun en 10 s
-    Private Shared Function Visionneuse(ByVal fichier As String) As String
-        For essai = 1 To 100
-            Dim lances As New Dictionary(Of Integer, String)
-            For Each d In IO.Directory.GetDirectories("/proc").Where(Function(x) IO.Path.GetFileName(x).All(AddressOf Char.IsDigit))
-                Try
-                    Dim ligne = IO.File.ReadAllText(IO.Path.Combine(d, "cmdline")).Replace(ControlChars.NullChar, " ")
-                    If ligne.Contains(fichier) Then lances(CInt(IO.Path.GetFileName(d))) = ligne
-                Catch ex As IO.IOException
-                End Try
-            Next
-            Dim vue = lances.Values.FirstOrDefault(Function(l) Not l.Contains("xdg-open"))
-            If vue IsNot Nothing Then
-                For Each p In lances.OrderBy(Function(x) x.Value = vue)
-                    Process.GetProcessById(p.Key).Kill()
-                Next
-                Return vue
-            End If
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
-    End Function
 
     ' Répond Oui aux nb prochaines questions, l'une après l'autre
     Private Shared Sub RepondreOui(ByVal nb As Integer)
@@ -238,7 +210,7 @@ Public Class TestsPieces
         Dim f = OuvrirPieces()
         f.CboFiltreFamille.Text = "CABLE"
         Assert.Equal({"F2"}, Colonne(f.C1FGPieces1, 0).Where(Function(x) x.StartsWith("F")).ToArray())
-        Cliquer(f.chkFiltre)
+        Protege(f.chkFiltre, "OnClick", EventArgs.Empty)
         Assert.Equal({"F2", "F3"}, Colonne(f.C1FGPieces1, 0).Where(Function(x) x.StartsWith("F")).ToArray())
         f.CboFiltreFamille.SelectedIndex = 0
         f.CboFiltreProp.Text = "P1"

@@ -39,7 +39,7 @@ Public Class TestsPrets
         Dim g As FrmGestionPrets = Application.OpenForms.OfType(Of FrmGestionPrets)().Last()
         If pret <> "" Then
             g.C1FGPrets.Row = Ligne(g.C1FGPrets, pret, 4)
-            Evenement(g.C1FGPrets, "OnClick", EventArgs.Empty)
+            Protege(g.C1FGPrets, "OnClick", EventArgs.Empty)
         End If
         Return g
     End Function
@@ -48,33 +48,15 @@ Public Class TestsPrets
         Return grille.FindRow(texte, 1, col, False, True, False)
     End Function
 
-    ''' <summary>Ce que fait l'utilisateur sur un contrôle (clic, sortie du champ, bouton de la souris enfoncé hors des cellules).</summary>
-    Private Shared Sub Evenement(ByVal c As Control, ByVal nom As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Shared Sub ClicDroit(ByVal grille As C1.Win.C1FlexGrid.C1FlexGrid, ByVal row As Integer)
         grille.Row = row
-        Evenement(grille, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, -1, -1, 0))
+        Protege(grille, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, -1, -1, 0))
     End Sub
 
     ''' <summary>Code lu par la douchette : le texte puis Entrée.</summary>
     Private Shared Sub Scanner(ByVal champ As TextBox, ByVal code As String)
         champ.Text = code
-        Evenement(champ, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-    End Sub
-
-    ''' <summary>Répond à la boîte de la bibliothèque d'impression (FrmImpression) dès qu'elle est ouverte.</summary>
-    Private Shared Sub Impression(ByVal action As Action(Of Form))
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                Dim f As Form = Application.OpenForms("FrmImpression")
-                If f Is Nothing Then Return
-                minuterie.Stop()
-                action(f)
-            End Sub
-        minuterie.Start()
+        Protege(champ, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     ''' <summary>Exporte la fiche (0) ou la liste (1) choisie dans la boîte d'impression et rend le texte exporté.</summary>
@@ -104,10 +86,10 @@ Public Class TestsPrets
         Assert.True(g.FraDetail.Visible)
         Assert.Equal("P48", g.C1FGLignes(1, 1))
 
-        Evenement(g.ChkEtat2, "OnClick", EventArgs.Empty)
+        Protege(g.ChkEtat2, "OnClick", EventArgs.Empty)
         Assert.True(Ligne(g.C1FGPrets, "PF-B", 4) > 0)
         g.TxtDate0.Text = AfficheDate(0, Today.AddDays(-1))
-        Evenement(g.TxtDate0, "OnLeave", EventArgs.Empty)
+        Protege(g.TxtDate0, "OnLeave", EventArgs.Empty)
         Assert.Equal(-1, Ligne(g.C1FGPrets, "PF-C", 4))
         Assert.True(Ligne(g.C1FGPrets, "PF-A", 4) > 0)
 
@@ -174,7 +156,7 @@ Public Class TestsPrets
                                      c.CmdVa0.PerformClick()
                                  End Sub)
         Dim bon As String = ""
-        Impression(Sub(f)
+        RepondreA("FrmImpression", Sub(f)
                        bon = Exporter(f, 0)
                        f.Close()
                    End Sub)
@@ -421,7 +403,7 @@ Public Class TestsPrets
         Assert.Equal("DUPONT", vgIdElem_Info)
         Assert.Same(vgMenuPretComplet, p.ContextMenuStrip)
 
-        Evenement(p.ChkEtat1, "OnClick", EventArgs.Empty)
+        Protege(p.ChkEtat1, "OnClick", EventArgs.Empty)
         Assert.Equal(-1, p.C1FGPrets.FindRow("PP-B", 2, 0, False, True, False))
         Assert.True(p.C1FGPrets.FindRow("PP-A", 2, 0, False, True, False) > 1)
         p.TlbPlanning_Button1.PerformClick()
@@ -437,7 +419,7 @@ Public Class TestsPrets
         Dim g As FrmGestionPrets = Gestion("PI-A")
         g.C1FGPrets(Ligne(g.C1FGPrets, "PI-B", 4), 0) = True
         Dim fiches As String = "", liste As String = ""
-        Impression(Sub(f)
+        RepondreA("FrmImpression", Sub(f)
                        fiches = Exporter(f, 0)
                        liste = Exporter(f, 1)
                        f.Close()
@@ -514,7 +496,7 @@ Public Class TestsPrets
         Assert.Equal(0L, Lire("select count(*) from lignes_prets where num_pr='PX-A' and etat>0"))
         Assert.Equal(0S, Lire("select etatsys from pieces where id_piece='P40'"))
 
-        Evenement(g.ChkEtat2, "OnClick", EventArgs.Empty)
+        Protege(g.ChkEtat2, "OnClick", EventArgs.Empty)
         g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PX-C", 4)
         Dim suppression = MessageSuivant()
         g.TlbPrets_Button5.PerformClick()
