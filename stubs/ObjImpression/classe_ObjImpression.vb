@@ -230,7 +230,8 @@ Namespace Global.Avetech_ObjImpression64
                     poids(c) = Math.Max(poids(c), Math.Min(40, Texte(r(c)).Length))
                 Next
             Next
-            doc.DefaultPageSettings.Landscape = poids.Sum() > 110
+            Dim total As Single = poids.Sum()
+            doc.DefaultPageSettings.Landscape = total > 110
             Dim ligne As Integer = 0
             AddHandler doc.BeginPrint, Sub(s As Object, e As PrintEventArgs) ligne = 0
             AddHandler doc.PrintPage,
@@ -253,7 +254,7 @@ Namespace Global.Avetech_ObjImpression64
                             If rg >= 0 And y + h > zone.Bottom Then Exit For
                             Dim x As Single = zone.Left
                             For c As Integer = 0 To n - 1
-                                Dim larg As Single = zone.Width * poids(c) / poids.Sum()
+                                Dim larg As Single = zone.Width * poids(c) / total
                                 g.DrawString(If(rg < 0, t.Columns(c).ColumnName, Texte(t.Rows(rg)(c))), If(rg < 0, fGras, fTexte), Brushes.Black, New RectangleF(x, y, larg - 4, h))
                                 x += larg
                             Next
