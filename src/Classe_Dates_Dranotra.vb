@@ -50,6 +50,7 @@ Public Class Classe_Dates_Dranotra
             LireDate = False
         End If
         FrmSaisDate.Close()
+        FrmSaisDate.Dispose()
 
     End Function
 
@@ -82,6 +83,7 @@ Public Class Classe_Dates_Dranotra
             LirePlage = False
         End If
         FrmSaisDate.Close()
+        FrmSaisDate.Dispose()
 
     End Function
 
