@@ -631,6 +631,7 @@ Module Declarations
             ODBCDataSet.Fill(ODataSet)
             ODBCDataSet.Dispose()
         Catch ex As Exception
+            If vgBoolTransationEnCours = True Then Throw
             vgConnexion.Close()
             vgConnexion.Open()
             Dim ODBCDataSet As OleDbDataAdapter = New OleDbDataAdapter(strRequete, vgConnexion)
@@ -653,17 +654,21 @@ Module Declarations
         Dim Cmd As OleDbCommand
         VerifierConnexionBDD()
         Cmd = New OleDbCommand(ordreSQL)
-        Cmd.Connection = vgConnexion
-        'Dans le cas d'une transaction en cours
-        If vgBoolTransationEnCours Then
-            Cmd.Transaction = vgTransaction
-        End If
-        Cmd.ExecuteNonQuery()
-        If vgBoolMonoposte = False Then
-            If Not vgBoolTransationEnCours Then
-                vgConnexion.Close()
+        Try
+            Cmd.Connection = vgConnexion
+            'Dans le cas d'une transaction en cours
+            If vgBoolTransationEnCours Then
+                Cmd.Transaction = vgTransaction
             End If
-        End If
+            Cmd.ExecuteNonQuery()
+        Finally
+            Cmd.Dispose()
+            If vgBoolMonoposte = False Then
+                If Not vgBoolTransationEnCours Then
+                    vgConnexion.Close()
+                End If
+            End If
+        End Try
     End Sub
 
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++

@@ -40,6 +40,10 @@ Namespace Global.System.Data.OleDb
             Return Commande.ExecuteNonQuery()
         End Function
 
+        Public Sub Dispose()
+            Commande.Dispose()
+        End Sub
+
     End Class
 
     Public Class OleDbParameterCollection
