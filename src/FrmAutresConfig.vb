@@ -24,6 +24,7 @@ Friend Class FrmAutresConfig
         OuvrirDataSet("select texterel1,imal from configuration", dS1)
         Me.TxtParam1.Text = AfficheStr(dS1.Tables(0).Rows(0).Item(0))
         'Détermine si le paramètre gestion cb est à oui:
+        ChkCodesBarres.CheckState = CheckState.Unchecked
         If Not IsDBNull(dS1.Tables(0).Rows(0).Item(1)) Then
             If dS1.Tables(0).Rows(0).Item(1) = 1 Then
                 ChkCodesBarres.CheckState = CheckState.Checked
