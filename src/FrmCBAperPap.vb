@@ -6,15 +6,17 @@ Friend Class FrmCBAperPap
 	Public strModele As String
 
     ''' <summary>
-    ''' Set to 1 by the first Paint, so labels and margin lines are drawn only on that Paint.
+    ''' Set to 1 by the first Paint, which keeps the label row count for later Paints.
     ''' Prechargement resets it to 0.
     ''' </summary>
     Dim compteur As Short
+    Dim nbLignesModele As Short
 
 
     Public Sub Prechargement()
         Dim rstmodele As DataSet
         'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
+        RemoveHandler PictPapier.Paint, AddressOf PictPapier_Paint
         AddHandler PictPapier.Paint, AddressOf PictPapier_Paint
 
         compteur = 0
@@ -76,6 +78,10 @@ Friend Class FrmCBAperPap
             'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
             If compteur = 0 Then
                 compteur = compteur + 1
+                nbLignesModele = NbLignEtiq
+            Else
+                NbLignEtiq = nbLignesModele
+            End If
                 'Calcul des coeffs d'ajustement
                 If Imprimante.PrinterSettings.DefaultPageSettings.Landscape = True Then
                     ' In landscape the preview width is matched against PaperSize.Height and the
@@ -116,7 +122,6 @@ Friend Class FrmCBAperPap
                 '-> Affichage des lignes rouge dans l'axe des abscisses et ordonnées
                 .DrawLine(Pens.Red, (MargeGaucheChoisie * coeflargeur), 0, (MargeGaucheChoisie * coeflargeur), HauteurPapier)
                 .DrawLine(Pens.Red, 0, (MargeHauteChoisie * coeffhauteur), LargeurPapier, (MargeHauteChoisie * coeffhauteur))
-            End If
         End With
     End Sub
 End Class
