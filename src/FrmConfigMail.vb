@@ -69,17 +69,17 @@ Friend Class FrmConfigMail
 
             RdbMethMess0.Checked = True
         Else 'par objet coupdefil (Outlook) 
-            ' Type 3 loads none of the phrase fields, because its frame stays hidden.
+            ' Type 3 loads the phrase fields too, although its frame stays hidden.
+            TxtEmail5.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(7)) 'pour
+            TxtEmail6.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(12)) 'cc
+            TxtEmail7.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(8)) 'sujet
+            TxtEmail8.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(9)) 'corps du message
+            TxtEmail9.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(10)) 'piece jointe
+            TxtEmail10.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(11)) 'signature
+            TxtEmail11.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(15)) 'separe par
             If Rds.Tables(0).Rows(0).Item(0) = 3 Then
                 RdbMethMess3.Checked = True
             Else
-                TxtEmail5.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(7)) 'pour
-                TxtEmail6.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(12)) 'cc
-                TxtEmail7.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(8)) 'sujet
-                TxtEmail8.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(9)) 'corps du message
-                TxtEmail9.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(10)) 'piece jointe
-                TxtEmail10.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(11)) 'signature
-                TxtEmail11.Text = AfficheStr(Rds.Tables(0).Rows(0).Item(15)) 'separe par
                 ' TxtEmail4 is filled only for type 2; for type 1 it keeps whatever text it
                 ' already held.
                 If Rds.Tables(0).Rows(0).Item(0) = 2 Then 'avec navigateur
@@ -149,7 +149,7 @@ Friend Class FrmConfigMail
     End Sub
 
     Private Sub CmdVA0_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles CmdVA0.Click
-        Dim TypeEnvoi As Short, NumPortSmtp As Short, Auth As Short
+        Dim TypeEnvoi As Short, NumPortSmtp As Integer, Auth As Short
         Dim UserSmtp As String, MotPasseSmtp As String, Phrase_cde As String
         If RdbMethMess0.Checked = True Then
             If ChkAuth.Checked = True Then
@@ -161,10 +161,10 @@ Friend Class FrmConfigMail
                 UserSmtp = ""
                 MotPasseSmtp = ""
             End If
-            If IsNumeric(TxtEmail3.Text) = True Then
-                NumPortSmtp = CShort(TxtEmail3.Text)
+            If IsNumeric(TxtEmail3.Text) = True AndAlso CDbl(TxtEmail3.Text) >= 0 AndAlso CDbl(TxtEmail3.Text) <= 65535 Then
+                NumPortSmtp = CInt(TxtEmail3.Text)
             Else
-                ' Non-numeric text is stored as 25 rather than rejected.
+                ' Non-numeric or out-of-range text is stored as 25 rather than rejected.
                 NumPortSmtp = 25
             End If
             Try

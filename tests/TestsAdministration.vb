@@ -120,6 +120,22 @@ Public Class TestsAdministration
         ' Le port non numérique est enregistré comme 25.
         Assert.Equal({"1||dest@localhost|2525|0", "2|xdg-email|dest@localhost|2525|0", "3|Outlook.Application|dest@localhost|2525|0",
                       "0|Outlook.Application|dest@localhost|25|1|relais"}, enBase)
+        ' La méthode 3 revalidée sans changement garde ses phrases enregistrées.
+        ExecuteSQL("update conf_email set typeenvoi=3")
+        Lancer(Of FrmConfigMail)(Principale, "A2", Sub(f)
+                                           f._TlbDElem_Button1.PerformClick()
+                                           f.CmdVA0.PerformClick()
+                                       End Sub)
+        Assert.Equal("3|dest@localhost", Valeur("select concat_ws('|', typeenvoi, phrase_desti) from conf_email"))
+        ' Un port au-delà d'un entier court est enregistré comme 25.
+        Lancer(Of FrmConfigMail)(Principale, "A2", Sub(f)
+                                           f._TlbDElem_Button1.PerformClick()
+                                           f.RdbMethMess0.PerformClick()
+                                           f.TxtEmail0.Text = "localhost"
+                                           f.TxtEmail3.Text = "70000"
+                                           f.CmdVA0.PerformClick()
+                                       End Sub)
+        Assert.Equal("0|25", Valeur("select concat_ws('|', typeenvoi, numportsmtp) from conf_email"))
     End Sub
 
     <Fact>
