@@ -22,6 +22,7 @@ Friend Class FrmCreaPret
         If RetourValide Then
             TextDropList_Empr.Text = vgIdElem
         End If
+        RetourValide = False
     End Sub
 
     Private Sub FrmCreaBS_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -81,7 +82,7 @@ Friend Class FrmCreaPret
             TextDropList_Empr.Enabled = BSSansSortie()
 
             CmdEmpr.Visible = TextDropList_Empr.Enabled
-            cmdCreer.Visible = CmdEmpr.Visible
+            cmdCreer.Visible = TextDropList_Empr.Enabled And Mid(DroitsUtilisateur, 3, 1) = "1"
 
         End If
         TextDropList_Empr.MaxDropDownLstVItems = 12

@@ -210,6 +210,21 @@ Public Class TestsPrets
         Assert.Equal("Tournage", g.C1FGPrets(r, 9))
         Assert.Equal("P14", g.C1FGLignes(1, 1))
         g.Close()
+        ' Sans le droit de créer un emprunteur, son bouton reste caché quand un prêt est modifié.
+        ExecuteSQL("insert into utilisateurs values('XPRETS','PRETS','P','XX','1000100000',null,1,null,'PRETS')")
+        Connecter("prets", "xx").TSBPrets.PerformClick()
+        g = Application.OpenForms.OfType(Of FrmGestionPrets)().Last()
+        g.C1FGPrets.Row = Ligne(g.C1FGPrets, "PM-A", 4)
+        Protege(g.C1FGPrets, "OnClick", EventArgs.Empty)
+        Dim creerVisible As Boolean = True
+        Repondre(Of FrmCreaPret)(Sub(c)
+                                     creerVisible = c.cmdCreer.Visible
+                                     Repondre(Of FrmSortiePiecesPret)(Sub(s) s._TlbLignes_Button1.PerformClick())
+                                     c.CmdVa1.PerformClick()
+                                 End Sub)
+        g.TlbPrets_Button3.PerformClick()
+        Assert.False(creerVisible)
+        g.Close()
     End Sub
 
     <Fact>
