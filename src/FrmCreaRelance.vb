@@ -80,8 +80,7 @@ Friend Class FrmCreaRelance
    'send an email using the specified SMTP server
    Private Function EnvoiSMTP() As Boolean
      Try
-       Dim oSMTP As New SmtpClient
-       Dim oMail As New MailMessage
+       Using oSMTP As New SmtpClient, oMail As New MailMessage
        Dim efrom As MailAddress
 
        With ObjImpression.StructMessagerie
@@ -106,6 +105,7 @@ Friend Class FrmCreaRelance
        oMail.Body = TxtRel3.Text
 
        oSMTP.Send(oMail)
+       End Using
 
        Return True
      Catch ex As Exception
@@ -119,7 +119,7 @@ Friend Class FrmCreaRelance
      Dim strObjMessagerie As String
 
      strObjMessagerie = ObjImpression.StructMessagerie.PhraseExpa & TxtRel1.Text
-     strObjMessagerie = strObjMessagerie & ObjImpression.StructMessagerie.PhraseSujet & TxtRel2.Text & ObjImpression.StructMessagerie.PhraseCorps & TxtRel3.Text
+     strObjMessagerie = strObjMessagerie & ObjImpression.StructMessagerie.PhraseSujet & Uri.EscapeDataString(TxtRel2.Text) & ObjImpression.StructMessagerie.PhraseCorps & Uri.EscapeDataString(TxtRel3.Text)
      Try
 
        System.Diagnostics.Process.Start("xdg-open", ArgumentXdgOpen(strObjMessagerie))
