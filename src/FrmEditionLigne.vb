@@ -44,8 +44,13 @@ Friend Class FrmEditionLigne
 		End If
 		
 		' CShort rewrites the quantity in canonical form, so "007" is stored as "7". A value
-		' outside -32768 to 32767 throws here.
-		TxtTaches29.Text = CStr(CShort(TxtTaches29.Text))
+		' outside -32768 to 32767, or with a fractional part, is refused here.
+		Dim Quantite As Double = CDbl(TxtTaches29.Text)
+		If Quantite <> System.Math.Floor(Quantite) Or Quantite < Short.MinValue Or Quantite > Short.MaxValue Then
+			Obj_Res_Dranotra.Message(26, "")
+			Exit Sub
+		End If
+		TxtTaches29.Text = CStr(CShort(Quantite))
 		
 		RetourValide = True
 		

@@ -94,7 +94,12 @@ Friend Module Outils
                     If f.Visible AndAlso voulue(f) Then
                         minuterie.Stop()
                         minuterie.Dispose()
-                        action(f)
+                        ' Une action qui échoue ferme la fenêtre : le test reprend la main et ses vérifications échouent.
+                        Try
+                            action(f)
+                        Catch
+                            f.Close()
+                        End Try
                         Exit For
                     End If
                 Next

@@ -328,7 +328,7 @@ Public Class TestsEtiquettes
     Public Sub Lignes_ajoutee_modifiee_et_retiree()
         ExecuteSQL(Modele)
         Dim ajoutee As String = Nothing, refusee As String = Nothing, acceptee As String = Nothing, copies As String = Nothing, restantes As String = Nothing
-        Dim message As String = Nothing
+        Dim message As String = Nothing, horsBornes As String = Nothing
         OuvrirEtiquettes(0, Sub(f)
                                 Dim g = f.C1FGPieces
                                 Dim ligne As Func(Of Integer, String) = Function(r) String.Join("|", Enumerable.Range(0, 8).Select(Function(c) CStr(g.Item(r, c))))
@@ -352,9 +352,14 @@ Public Class TestsEtiquettes
                                 f.TlbFonctions.Items(2).PerformClick()
                                 message = lu()
                                 refusee = ligne(2)
-                                ' Nouveau code accepté, copies reportées sur toutes les lignes
+                                ' Nouveau code accepté, copies reportées sur toutes les lignes, après un nombre de copies
+                                ' hors des bornes d'un entier court refusé
                                 Repondre(Of FrmEditionLigne)(Sub(e)
                                                                  e.TxtTaches27.Text = "2000002"
+                                                                 e.TxtTaches29.Text = "40000"
+                                                                 Dim refus = MessageSuivant()
+                                                                 e.CmdVA0.PerformClick()
+                                                                 horsBornes = refus()
                                                                  e.TxtTaches29.Text = "3"
                                                                  e.CmdVA0.PerformClick()
                                                              End Sub)
@@ -369,6 +374,7 @@ Public Class TestsEtiquettes
         Assert.Equal("ETQ-P1|1000001|Perceuse|2|MAG1|A1|SALLE1|PROP1", ajoutee)
         Assert.Equal(LireChaine(289), message)
         Assert.Equal("ETQ-P2|1000002|Scie|1||||", refusee)
+        Assert.Equal(LireChaine(26), horsBornes)
         Assert.Equal("ETQ-P2|2000002|Scie|3||||", acceptee)
         Assert.Equal("2000002", Valeur("select cbarres from pieces where id_piece='ETQ-P2'"))
         Assert.Equal("3|3|3", copies)
