@@ -193,7 +193,7 @@ Friend Class FrmEmprunteurs
 
         Else
 
-            If C1FGDesti.Row > 1 Then
+            If C1FGDesti.Row > 0 Then
                 If TxtEmpr0.Text <> C1FGDesti.Item(C1FGDesti.Row, 0) Then Call AfficheSelection()
             End If
             Select Case Button.Owner.Items.IndexOf(Button)

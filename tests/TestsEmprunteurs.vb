@@ -105,6 +105,14 @@ Public Class TestsEmprunteurs
                                Assert.Equal("SU1", f.TxtEmpr0.Text)
                            End Sub)
         Assert.Equal("SU1", Base("select id_empr from emprunteurs where id_empr like 'SU%'"))
+        ' La première ligne choisie sans clic, SU1 encore affiché : c'est la première ligne qui est supprimée.
+        Emprunteur("0SU", "Tête de liste")
+        Emprunteurs("SU1", Sub(f)
+                               f.C1FGDesti.Row = 1
+                               Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
+                               f.TlbMenuElements.Items(4).PerformClick()
+                           End Sub)
+        Assert.Equal("SU1", Base("select group_concat(id_empr) from emprunteurs where id_empr like '%SU%'"))
     End Sub
 
     <Fact>
