@@ -365,11 +365,16 @@ Partial Class FrmGestionPrets
                 rec.Dispose()
                 If Obj_Res_Dranotra.Dialogue(23, 188, " (" & strNumPret & ")", "", "", "") Then
                     Try
+                        OuvertureTransaction()
                         ExecuteSQL("delete from lignes_prets" _
                                 & " where num_pr=" & FcStr(strNumPret))
                         ExecuteSQL("delete from prets" _
                                 & " where num_pr=" & FcStr(strNumPret))
+                        FermetureTransaction(True)
                     Catch
+                        If Not IsNothing(vgTransaction) Then
+                            FermetureTransaction(False)
+                        End If
                         Obj_Res_Dranotra.Message(190, "")
                     End Try
                 End If
