@@ -174,15 +174,14 @@ Friend Class FrmHisto
 			Case 4
 		End Select
 		
-		' The end date is stretched to 23:59 that day so its movements are listed. For example,
-		' 10/03 becomes 10/03 23:59.
-		DateMax = DateAdd(Microsoft.VisualBasic.DateInterval.Hour, 23, CDate(TxtDate1.Text))
-		DateMax = DateAdd(Microsoft.VisualBasic.DateInterval.Minute, 59, DateMax)
+		' The end date is stretched to midnight of the next day, an exclusive bound, so all its
+		' movements are listed. For example, 10/03 becomes 11/03 00:00.
+		DateMax = DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))
 		
 		Dim RsMvts As DataSet
 		Dim strTmp2 As String
 		
-		strTmp2 = FcDate(1, TxtDate0.Text) & " and date_ev<=" & FcDate(2, DateMax) & strTmp1
+		strTmp2 = FcDate(1, TxtDate0.Text) & " and date_ev<" & FcDate(2, DateMax) & strTmp1
 		
 		' The query reruns only when the filter text changes. strReqEnCours starts empty, so the
 		' first call always loads, and leaving a field unchanged never reloads.

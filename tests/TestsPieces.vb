@@ -308,11 +308,13 @@ Public Class TestsPieces
     Public Sub Historique_des_mouvements()
         ExecuteSQL("insert into pieces values('H1',null,null,null,null,'OUTIL','Niveau','H1',null,null,0,0,null),('H2',null,null,null,null,'CABLE','Prise','H2',null,null,0,0,null)")
         ExecuteSQL("insert into mvts_pieces values('H1','Sortie',now() - interval 10 day,'EMP1','PRH1',1),('H1','Sortie',now() - interval 100 day,'EMP2','PRH0',1),('H2','Sortie',now() - interval 5 day,'EMP2','PRH2',1)")
+        ' Un mouvement de la dernière minute du jour de fin est listé.
+        ExecuteSQL("insert into mvts_pieces values('H2','Retour',curdate() + interval 86370 second,'EMP1','PRH3',2)")
         Dim f = OuvrirPieces()
         Clic(f.TlbPieces_Histo)
         Dim h = Application.OpenForms.OfType(Of FrmHisto)().Last()
         Dim mvts = Function() String.Join(",", Enumerable.Range(1, h.C1FGMvts.Rows.Count - 1).Where(Function(r) CStr(h.C1FGMvts(r, 1)).StartsWith("H")).Select(Function(r) h.C1FGMvts(r, 1) & "/" & h.C1FGMvts(r, 5)))
-        Assert.Equal("H2/PRH2,H1/PRH1", mvts())
+        Assert.Equal("H2/PRH3,H2/PRH2,H1/PRH1", mvts())
         h.CboFiltreFamille.Text = "OUTIL"
         Assert.Equal("H1/PRH1", mvts())
         h.TxtDate0.Focus()
