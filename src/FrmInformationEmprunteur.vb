@@ -116,6 +116,7 @@ Friend Class FrmInformationEmprunteur
             ' Row 0 is the header, so a count of 1 empties the list. This matters because
             ' LectureEquip runs again after each search.
             C1FGPrets.Rows.Count = 1 'vide le tableau
+            Me.ContextMenuStrip = Nothing
             If Adodc.Tables(0).Rows.Count > 0 Then
                 For i = 0 To (Adodc.Tables(0).Rows.Count - 1)
                     Select Case Adodc.Tables(0).Rows(i).Item(1)
