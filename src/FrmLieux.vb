@@ -278,6 +278,7 @@ Public Class FrmLieux
             '-----
             Dim fli As New FrmProprietaires
             fli.ShowDialog()
+            fli.Dispose()
             RemplirObjTextDropList(TextDropList_Prop, LireChaine(388), "proprietaires", 2, LireChaine(28) & ";" & LireChaine(88), New Integer() {120, 200}, "idprop,nomprop", "", "idprop", True, False, True, False)
             '-----
             strProp = ""
