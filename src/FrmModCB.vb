@@ -281,10 +281,11 @@ Friend Class FrmModCB
         Dim RegModele, NbLignes, NbCol, TypePap, OrientPap, Codif, VoirPr, VoirLbPr, VoirID, VoirDes, VoirIDLieu, VoirAdr As Short
         Dim LargEtiq, HEtiq, MargeSup, Margegau, EspHz, EspVert, HeightCB As Single
         ' The assignments to Short convert implicitly. A fractional entry is rounded, and a value
-        ' outside the Short range raises an exception.
-        RegModele = TxtCB1.Text
-        NbLignes = TxtCB2.Text
-        NbCol = TxtCB3.Text
+        ' outside the Short range, here or in a position below, shows message 193.
+        Try
+            RegModele = TxtCB1.Text
+            NbLignes = TxtCB2.Text
+            NbCol = TxtCB3.Text
         MargeSup = TxtCB4.Text
         Margegau = TxtCB5.Text
         HEtiq = TxtCB6.Text
@@ -359,6 +360,10 @@ Friend Class FrmModCB
             End If
             VoirAdr = TxtPosition5.Text
         End If
+        Catch ex As OverflowException
+            Obj_Res_Dranotra.Message(193, "")
+            Exit Sub
+        End Try
         If RdbCodif0.Checked = True Then
             Codif = 0
         Else
@@ -380,12 +385,17 @@ Friend Class FrmModCB
                 Exit Sub
             End Try
         Else
+            Try
             ExecuteSQL("update mod_cb set id_modcb=" & FcStr(TxtCB0.Text) & ",rg_mod=" & RegModele & ",codif=" & Codif & ",t_pap=" _
                 & TypePap & ",o_pap=" & OrientPap & ",nblignes=" & NbLignes & ",nbcol=" & NbCol & ",larg_etiq=" & FcNum(LargEtiq) _
                 & ",ht_etiq=" & FcNum(HEtiq) & ",marge_sup=" & FcNum(MargeSup) & ",marge_gau=" & FcNum(Margegau) _
                 & ",esp_hz=" & FcNum(EspHz) & ",esp_vert=" & FcNum(EspVert) & ",ht_barres=" & FcNum(HeightCB) _
                 & ",v_barres=" & VoirPr & ",v_cbarres=" & VoirLbPr & ",v_id=" & VoirID _
                 & ",v_des=" & VoirDes & ",v_id_lieu=" & VoirIDLieu & ",v_adr=" & VoirAdr & " where id_modcb=" & FcStr(ModCBCourant))
+            Catch ex As Exception
+                Obj_Res_Dranotra.Message(375, ex.Message)
+                Exit Sub
+            End Try
         End If
         ' The list is refreshed first, while the fields are still enabled. Then the form goes back
         ' to browse mode.

@@ -188,20 +188,26 @@ Public Class TestsEtiquettes
                           Dim lu = MessageSuivant()
                           f.CmdVA0.PerformClick()
                           messages.Add(lu())
-                          f.TxtCB2.Text = "8"
-                          f.ChkVoir3.Checked = True : f.TxtPosition3.Text = ""
+                          ' Hors des bornes d'un entier court
+                          f.TxtCB2.Text = "40000"
                           lu = MessageSuivant()
                           f.CmdVA0.PerformClick()
                           messages.Add(lu())
+                          f.TxtCB2.Text = "8"
+                          For Each position In {"", "99999"}
+                              f.ChkVoir3.Checked = True : f.TxtPosition3.Text = position
+                              lu = MessageSuivant()
+                              f.CmdVA0.PerformClick()
+                              messages.Add(lu())
+                          Next
                           f.ChkVoir3.Checked = False
                           f.TxtCB0.Text = "etiq"
                           lu = MessageSuivant()
                           f.CmdVA0.PerformClick()
                           messages.Add(lu())
                       End Sub)
-        Assert.Equal(LireChaine(193), messages(0))
-        Assert.Equal(LireChaine(193), messages(1))
-        Assert.StartsWith(LireChaine(375), messages(2))
+        Assert.Equal(Enumerable.Repeat(LireChaine(193), 4), messages.Take(4))
+        Assert.StartsWith(LireChaine(375), messages(4))
         Assert.Equal(1L, Valeur("select count(*) from mod_cb"))
         Assert.Equal(33D, CDec(Valeur("select ht_etiq from mod_cb")))
     End Sub
