@@ -3,8 +3,8 @@ Friend Class FrmModeleCBAperPap
 	Public strIdModele As String
 	
 	''' <summary>
-	''' The Paint handler draws only while this is 0. Painting consumes NbLignEtiq, so it cannot be
-	''' repeated.
+	''' The Paint handler draws only while this is 0. It is set while drawing and reset afterwards, so
+	''' every repaint draws again.
 	''' </summary>
 	Private compteur As Short
 	'Variables contenant les récupération des paramètres du papier
@@ -51,6 +51,7 @@ Friend Class FrmModeleCBAperPap
 			End If
 			
 			'-- Affectation de l'événement Paint pour le picture Papier
+			RemoveHandler PictPapier.Paint, AddressOf PictPapier_Paint
 			AddHandler PictPapier.Paint, AddressOf PictPapier_Paint
 		End If
 		objDataset.Dispose()
@@ -126,6 +127,7 @@ Friend Class FrmModeleCBAperPap
 		Dim RatioHori, RatioVert As Single
 		Dim LargeurEtq, HauteurEtq As Single
 		Dim PosdeHauteVariable As Single
+		Dim nbLignes As Short
 		
 		objGraph = e.Graphics
 		
@@ -148,18 +150,20 @@ Friend Class FrmModeleCBAperPap
 			'----------------------------
 			'-- Génération de l'aperçu
 			'----------------------------
-			Do While Me.NbLignEtiq <> 0
+			nbLignes = Me.NbLignEtiq
+			Do While nbLignes <> 0
 				PositionGaucheZx = Me.MargeGaucheChoisie * RatioHori
 				For k = 1 To Me.NbColEtiq
 					objGraph.DrawRectangle(System.Drawing.Pens.Green, PositionGaucheZx, PosdeHauteVariable, LargeurEtq, HauteurEtq)
 					PositionGaucheZx = PositionGaucheZx + ((Me.LargeurEtiquette + Me.EspaceInterColonnes) * RatioHori)
 				Next k
 				PosdeHauteVariable = PosdeHauteVariable + ((Me.HauteurEtiquette + Me.EspaceInterLignes) * RatioVert)
-				' The field itself is decremented, so it is 0 after the first paint.
-				Me.NbLignEtiq = Me.NbLignEtiq - 1
+				' A local copy is decremented, so the field keeps its value for later paints.
+				nbLignes = nbLignes - 1
 			Loop 
 			objGraph.DrawLine(System.Drawing.Pens.Red, Me.MargeGaucheChoisie * RatioHori, 0.0!, Me.MargeGaucheChoisie * RatioHori, Me.HauteurPapier)
 			objGraph.DrawLine(System.Drawing.Pens.Red, 0.0!, Me.MargeHauteChoisie * RatioVert, Me.LargeurPapier, Me.MargeHauteChoisie * RatioVert)
+			Me.compteur = 0
 		End If
 	End Sub
 End Class
