@@ -114,8 +114,9 @@ Friend Class FrmModeles
 			ComDialogOpen.Title = LireChaine(98)
 			ComDialogOpen.Filter = LireChaine(99)
 			ComDialogOpen.FilterIndex = 1
-			ComDialogOpen.ShowDialog()
-			TxtModImp1.Text = ComDialogOpen.FileName
+			If ComDialogOpen.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+				TxtModImp1.Text = ComDialogOpen.FileName
+			End If
 		Catch
 		End Try
 	End Sub
