@@ -116,7 +116,7 @@ Friend Class FrmMvtsRapides
 
                         CreaPret()
 
-                        If CboPretsPrepa.Visible Then
+                        If CboPretsPrepa.Visible AndAlso C1FGSorties.Rows.Count = 1 Then
                             ' Index 0 is the placeholder entry, so only a real prepared loan is
                             ' deleted once its items have gone into the new loan.
                             If CboPretsPrepa.SelectedIndex > 0 Then
