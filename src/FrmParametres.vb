@@ -30,16 +30,20 @@ Friend Class FrmParametres
                 NumDElem = 2
                 Dim f As New FrmDElem
                 f.ShowDialog()
+                f.Dispose()
             Case "P1"
                 SelectGroupe = True
                 Dim f As New FrmDArboElem
                 f.ShowDialog()
+                f.Dispose()
             Case "P2"
                 Dim f As New FrmProprietaires
                 f.ShowDialog()
+                f.Dispose()
             Case "P3"
                 Dim f As New FrmLieux
                 f.ShowDialog()
+                f.Dispose()
         End Select
     End Sub
 	
