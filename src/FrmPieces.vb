@@ -143,6 +143,7 @@ Friend Class FrmPieces
     Private Sub CmdPiece_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdPiece.Click
         Dim FrmChPiece As New FrmCherchePiece
         FrmChPiece.ShowDialog()
+        FrmChPiece.Dispose()
         If RetourValide = True Then
             TxtPiece.Text = vgIdPiece
             AffichePieceCherchee()
@@ -430,13 +431,14 @@ Friend Class FrmPieces
                     chkUtilisable.Enabled = False
             End Select
             ' Setting CboLieu raises CboLieu_SelectedIndexChanged, which clears txtProp and, for a
-            ' real place, refills it with that place's owner. The item's own idprop set above
-            ' survives only when the selected place does not change.
+            ' real place, refills it with that place's owner. The item's own idprop is therefore
+            ' set again once the place is selected.
             If Not IsDBNull(oRow.Item(1)) Then
                 CboLieu.Text = oRow.Item(1)
             Else
                 CboLieu.SelectedIndex = 0 'laisser vide
             End If
+            txtProp.Text = AfficheStr(oRow.Item(2))
             If Not IsDBNull(oRow.Item(5)) Then
                 CboFamille.Text = oRow.Item(5)
             Else
@@ -485,6 +487,7 @@ Friend Class FrmPieces
             ' Exact, case-sensitive match on column 0 from row 1 without wrapping. If it fails,
             ' the first row is shown, or the panel is cleared when the list is empty.
             C1FGPieces1.Row = C1FGPieces1.FindRow(vIdent, 1, 0, True, True, False)
+            If C1FGPieces1.Row < 1 Then Throw New ArgumentException(vIdent)
             C1FGPieces1.ShowCell(C1FGPieces1.Row, 0)
             AfficheDonnee()
         Catch
@@ -613,6 +616,7 @@ Friend Class FrmPieces
                 If RetourValide Then
                     frmCBr1.CboFamille.Text = CboFiltreFamille.Text
                     frmCBr1.ShowDialog()
+                    frmCBr1.Dispose()
                 Else
                     frmCBr1.Dispose()
                 End If
@@ -839,6 +843,7 @@ Friend Class FrmPieces
             NumDElem = 2
             Dim FrmDPf1 As New FrmDElem
             FrmDPf1.ShowDialog()
+            FrmDPf1.Dispose()
             RemplirCbo("fpieces", "id_fp", "", CboFamille, True, False, True)
             RemplirCbo("fpieces", "id_fp", "", CboFiltreFamille, False, True, False)
             CboFamille.SelectedIndex = 0
@@ -856,6 +861,7 @@ Friend Class FrmPieces
             NumDElem = 0
             FrmLieu1 = New FrmLieux
             FrmLieu1.ShowDialog()
+            FrmLieu1.Dispose()
             RemplirCbo("lieux", "codelieu", "", CboLieu, True, False, True)
             RemplirCbo("proprietaires", "idprop", "", CboFiltreProp, False, True, False)
             RemplirCbo("lieux", "codelieu", "", CboFiltreLieu, False, True, False)

@@ -147,9 +147,17 @@ Public Class TestsPieces
     <Fact>
     Public Sub Modifier_et_dupliquer()
         ExecuteSQL("insert into pieces values('M1','ATELIER','P1',null,null,'OUTIL','Marteau','M1CB',null,null,0,0,null)")
+        ExecuteSQL("insert into pieces values('SCIE1',null,'P2',null,null,'OUTIL','Scie','SCIE1CB',null,null,0,0,null)")
         Dim f = OuvrirPieces()
         Chercher(f, "m1")
         Assert.Equal("M1", f.txtid.Text)
+        ' Une pièce sans lieu montrée après M1 garde son propriétaire, aussi une fois modifiée.
+        Chercher(f, "scie1")
+        Clic(f._TlbPieces_Button3)
+        f.txtdesign.Text = "Scie égoïne"
+        Clic(f.CmdVA0)
+        Assert.Equal("P2", Lire("select idprop from pieces where id_piece='SCIE1'"))
+        Chercher(f, "m1")
         Clic(f._TlbPieces_Button3)
         f.txtid.Text = "M1B"
         f.txtdesign.Text = "Marteau lourd"
