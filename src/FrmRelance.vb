@@ -67,6 +67,7 @@ Public Class FrmRelance
                     RetourValide = True
                     Dim frmCRelance As New FrmCreaRelance()
                     frmCRelance.ShowDialog()
+                    frmCRelance.Dispose()
                     If RetourValide Then
                         'on affiche les rélances dans les onglets
                         AfficheRelances()
@@ -94,6 +95,7 @@ Public Class FrmRelance
                     Rs.Dispose()
                     FrmCRelance.strP_DHRelance = TabRelances.SelectedTab.Text
                     FrmCRelance.ShowDialog()
+                    FrmCRelance.Dispose()
                     If RetourValide Then
                         'on affiche les rélances dans les onglets
                         AfficheRelances()
@@ -108,6 +110,7 @@ Public Class FrmRelance
                         Dim FrmCRelance As New FrmCreaRelance()
                         FrmCRelance.strP_DHRelance = TabRelances.SelectedTab.Text
                         FrmCRelance.ShowDialog()
+                        FrmCRelance.Dispose()
                         If RetourValide Then
                             'on affiche les rélances dans les onglets
                             AfficheRelances()
@@ -128,13 +131,17 @@ Public Class FrmRelance
                 Dim rR As DataSet
                 OuvrirDataSet("select * from relances where num_pr=" & FcStr(vgNumPret) & " and dateh=" & FcDate(2, TabRelances.SelectedTab.Text), rR)
                 ' Column positions again; if the row is missing, the error is swallowed and the
-                ' fields keep their previous text.
+                ' fields are cleared.
                 TxtRel1.Text = AfficheStr(rR.Tables(0).Rows(0).Item(9))
                 TxtRel2.Text = AfficheStr(rR.Tables(0).Rows(0).Item(6))
                 TxtRel3.Text = AfficheStr(rR.Tables(0).Rows(0).Item(8))
                 TxtRel5.Text = AfficheStr(rR.Tables(0).Rows(0).Item(10))
                 rR.Dispose()
             Catch
+                TxtRel1.Text = ""
+                TxtRel2.Text = ""
+                TxtRel3.Text = ""
+                TxtRel5.Text = ""
             End Try
         End If
     End Sub
