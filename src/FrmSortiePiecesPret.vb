@@ -19,6 +19,7 @@ Friend Class FrmSortiePiecesPret
         vgParamMagAdr = 0
         Dim frmListe As New FrmChoixAdrMag
         frmListe.ShowDialog()
+        frmListe.Dispose()
 
         If RetourValide = True Then
             TxtMag0.Text = vgIdMagasin
@@ -146,6 +147,8 @@ Friend Class FrmSortiePiecesPret
                             strLocaletat = LireChaine(120)
                         Case 1 'Sur pret
                             strLocaletat = LireChaine(107)
+                        Case Else
+                            strLocaletat = ""
                     End Select
                     ' The grid order differs from the select order: the barcode (item 6) goes in
                     ' column 3, and family, store and address follow it.
@@ -258,6 +261,7 @@ Friend Class FrmSortiePiecesPret
                         frmListe.TlbFonctions.Items(2).Visible = False
                     End If
                     frmListe.ShowDialog()
+                    frmListe.Dispose()
 
                     'Mise à jour listing choix des pièces
                     AffichePiecesChoix()
@@ -486,6 +490,7 @@ Friend Class FrmSortiePiecesPret
 
         Dim frmListe As New FrmCherchePiece
         frmListe.ShowDialog()
+        frmListe.Dispose()
         If RetourValide = True Then
             vgIdPiece_Info = vgIdPiece
 
