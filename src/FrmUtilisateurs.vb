@@ -96,10 +96,10 @@ Friend Class FrmUtilisateurs
 		'********************************
 		'* Mise a jour des champs util.
 		'********************************
-		OuvrirDataSet("select * from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and prenom=" & FcStr(LstvUtil.FocusedItem.SubItems.Item(1).Text), RsMajChamps)
+		OuvrirDataSet("select * from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and (prenom=" & FcStr(LstvUtil.FocusedItem.SubItems.Item(1).Text) & IIf(LstvUtil.FocusedItem.SubItems.Item(1).Text = "", " or prenom is null", "") & ")", RsMajChamps)
 		txtLogin.Text = RsMajChamps.Tables(0).Rows(0).Item(8)
 		TxtUtil0.Text = RsMajChamps.Tables(0).Rows(0).Item(1)
-		TxtUtil1.Text = RsMajChamps.Tables(0).Rows(0).Item(2)
+		TxtUtil1.Text = AfficheStr(RsMajChamps.Tables(0).Rows(0).Item(2))
 		TxtUtil2.Text = RsMajChamps.Tables(0).Rows(0).Item(3)
 		TxtUtil5.Text = AfficheStr(RsMajChamps.Tables(0).Rows(0).Item(5))
 		If RsMajChamps.Tables(0).Rows(0).Item(6) = 1 Then
@@ -192,6 +192,7 @@ Friend Class FrmUtilisateurs
 		TxtUtil1.Text = ""
 		TxtUtil2.Text = ""
 		TxtUtil5.Text = ""
+		txtDomaine.Text = ""
 		chkUtilGere.CheckState = System.Windows.Forms.CheckState.Checked
 		ChkDroit0.CheckState = System.Windows.Forms.CheckState.Unchecked
 		ChkDroit1.CheckState = System.Windows.Forms.CheckState.Unchecked

@@ -172,6 +172,18 @@ Public Class TestsAdministration
                                          End Sub)
         Assert.Equal("jdupont", loginVu)
         Assert.Equal("*DUPONT|*|0|dranotra.local", Valeur("select concat_ws('|', id_util, mdp, util_local, domaine) from utilisateurs where nom='DUPONT'"))
+        ' Un utilisateur créé après l'affichage de ce compte ne prend pas son domaine.
+        Lancer(Of FrmUtilisateurs)(Principale, "A3", Sub(f)
+                                             Choisir(f.LstvUtil, "DUPONT")
+                                             f.TlbUtil_Button1.PerformClick()
+                                             f.txtLogin.Text = "pmartin"
+                                             f.TxtUtil0.Text = "Martin"
+                                             f.TxtUtil1.Text = "Paul"
+                                             f.TxtUtil2.Text = "secret"
+                                             f.CmdVA0.PerformClick()
+                                         End Sub)
+        Assert.Equal("1|", Valeur("select concat_ws('|', util_local, coalesce(domaine, '')) from utilisateurs where nom='MARTIN'"))
+        ExecuteSQL("delete from utilisateurs where nom='MARTIN'")
         Lancer(Of FrmUtilisateurs)(Principale, "A3", Sub(f)
                                              Choisir(f.LstvUtil, "DUPONT")
                                              Repondre(Of FrmDialogueRes)(Sub(d) d.cmdOui.PerformClick())
