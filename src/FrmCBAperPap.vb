@@ -5,21 +5,12 @@ Friend Class FrmCBAperPap
 	'--> Déclaration de la chaine liée à l'Id du Modèle de la CB
 	Public strModele As String
 
-    ''' <summary>
-    ''' Set to 1 by the first Paint, which keeps the label row count for later Paints.
-    ''' Prechargement resets it to 0.
-    ''' </summary>
-    Dim compteur As Short
-    Dim nbLignesModele As Short
-
 
     Public Sub Prechargement()
         Dim rstmodele As DataSet
         'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
         RemoveHandler PictPapier.Paint, AddressOf PictPapier_Paint
         AddHandler PictPapier.Paint, AddressOf PictPapier_Paint
-
-        compteur = 0
 
         ' The query must return at least one row, or Rows(0) below throws.
         Call OuvrirDataSet("select * from mod_cb where id_modcb=" & FcStr(strModele), rstmodele)
@@ -72,56 +63,51 @@ Friend Class FrmCBAperPap
         Dim Y As Single
         Dim Largeur As Single
         Dim Hauteur As Single
+        Dim nbLignes As Short
 
         With e.Graphics
 
             'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
-            If compteur = 0 Then
-                compteur = compteur + 1
-                nbLignesModele = NbLignEtiq
+            'Calcul des coeffs d'ajustement
+            If Imprimante.PrinterSettings.DefaultPageSettings.Landscape = True Then
+                ' In landscape the preview width is matched against PaperSize.Height and the
+                ' preview height against PaperSize.Width.
+                coeflargeur = PictPapier.Width / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Height
+                'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
+                coeffhauteur = PictPapier.Height / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Width
             Else
-                NbLignEtiq = nbLignesModele
+                'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
+                coeflargeur = PictPapier.Width / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Width
+                'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
+                coeffhauteur = PictPapier.Height / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Height
             End If
-                'Calcul des coeffs d'ajustement
-                If Imprimante.PrinterSettings.DefaultPageSettings.Landscape = True Then
-                    ' In landscape the preview width is matched against PaperSize.Height and the
-                    ' preview height against PaperSize.Width.
-                    coeflargeur = PictPapier.Width / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Height
-                    'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
-                    coeffhauteur = PictPapier.Height / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Width
-                Else
-                    'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
-                    coeflargeur = PictPapier.Width / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Width
-                    'UPGRADE_WARNING: L'élément PictPapier a une nouvelle gestion de la mise à l'échelle. Cliquez ici pour en savoir plus. En cliquant ici vous accéderez à l'Assistant de mise à niveau et pourrez appliquer la propriété AutoScaleMode à True.
-                    coeffhauteur = PictPapier.Height / Imprimante.PrinterSettings.DefaultPageSettings.PaperSize.Height
-                End If
 
-                '-> Affichage des étiquettes
-                Largeur = LargeurEtiquette * coeflargeur
-                ' Label sizes and margins are scaled by the same factors as the paper, so they
-                ' share its units. For example, a paper width of 850 and a preview width of 351
-                ' give about 0.413, so a label 200 wide is drawn about 83 pixels wide.
-                Hauteur = HauteurEtiquette * coeffhauteur
-                Y = MargeHauteChoisie * coeffhauteur
-                ' The loop runs while NbLignEtiq is nonzero and counts it down, leaving it at 0
-                ' after drawing.
-                While NbLignEtiq
-                    'UPGRADE_WARNING: Impossible de rechercher la propriété par défaut de l'objet NbLignEtiq. Cliquez ici pour en savoir plus.
-                    X = MargeGaucheChoisie * coeflargeur
-                    For cpt = 1 To NbColEtiq
-                        .DrawRectangle(Pens.Green, X, Y, Largeur, Hauteur)
-                        ' The step adds the column gap to the label width. For example, (200 + 10)
-                        ' * 0.4 moves X 84 pixels.
-                        X = X + (LargeurEtiquette + EspaceInterColonnes) * coeflargeur
-                    Next cpt
-                    Y = Y + (HauteurEtiquette + EspaceInterLignes) * coeffhauteur
-                    'UPGRADE_WARNING: Impossible de rechercher la propriété par défaut de l'objet NbLignEtiq. Cliquez ici pour en savoir plus.
-                    NbLignEtiq = NbLignEtiq - 1
-                End While
+            '-> Affichage des étiquettes
+            Largeur = LargeurEtiquette * coeflargeur
+            ' Label sizes and margins are scaled by the same factors as the paper, so they
+            ' share its units. For example, a paper width of 850 and a preview width of 351
+            ' give about 0.413, so a label 200 wide is drawn about 83 pixels wide.
+            Hauteur = HauteurEtiquette * coeffhauteur
+            Y = MargeHauteChoisie * coeffhauteur
+            ' The loop counts a copy of NbLignEtiq down, so every Paint draws all the rows.
+            nbLignes = NbLignEtiq
+            While nbLignes
+                'UPGRADE_WARNING: Impossible de rechercher la propriété par défaut de l'objet NbLignEtiq. Cliquez ici pour en savoir plus.
+                X = MargeGaucheChoisie * coeflargeur
+                For cpt = 1 To NbColEtiq
+                    .DrawRectangle(Pens.Green, X, Y, Largeur, Hauteur)
+                    ' The step adds the column gap to the label width. For example, (200 + 10)
+                    ' * 0.4 moves X 84 pixels.
+                    X = X + (LargeurEtiquette + EspaceInterColonnes) * coeflargeur
+                Next cpt
+                Y = Y + (HauteurEtiquette + EspaceInterLignes) * coeffhauteur
+                'UPGRADE_WARNING: Impossible de rechercher la propriété par défaut de l'objet NbLignEtiq. Cliquez ici pour en savoir plus.
+                nbLignes = nbLignes - 1
+            End While
 
-                '-> Affichage des lignes rouge dans l'axe des abscisses et ordonnées
-                .DrawLine(Pens.Red, (MargeGaucheChoisie * coeflargeur), 0, (MargeGaucheChoisie * coeflargeur), HauteurPapier)
-                .DrawLine(Pens.Red, 0, (MargeHauteChoisie * coeffhauteur), LargeurPapier, (MargeHauteChoisie * coeffhauteur))
+            '-> Affichage des lignes rouge dans l'axe des abscisses et ordonnées
+            .DrawLine(Pens.Red, (MargeGaucheChoisie * coeflargeur), 0, (MargeGaucheChoisie * coeflargeur), HauteurPapier)
+            .DrawLine(Pens.Red, 0, (MargeHauteChoisie * coeffhauteur), LargeurPapier, (MargeHauteChoisie * coeffhauteur))
         End With
     End Sub
 End Class

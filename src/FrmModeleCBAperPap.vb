@@ -2,11 +2,6 @@ Friend Class FrmModeleCBAperPap
 	Inherits System.Windows.Forms.Form
 	Public strIdModele As String
 	
-	''' <summary>
-	''' The Paint handler draws only while this is 0. It is set while drawing and reset afterwards, so
-	''' every repaint draws again.
-	''' </summary>
-	Private compteur As Short
 	'Variables contenant les récupération des paramètres du papier
 	Private HauteurPapier As Single
 	Private LargeurPapier As Single
@@ -23,8 +18,6 @@ Friend Class FrmModeleCBAperPap
 	Private Sub FrmCBAperPap_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim objDataset As DataSet
 		Dim StrSql As String
-		
-		Me.compteur = 0
 		
 		StrSql = "select * from mod_cb where id_modcb=" & FcStr(Me.strIdModele)
 		Call OuvrirDataSet(StrSql, objDataset)
@@ -131,39 +124,34 @@ Friend Class FrmModeleCBAperPap
 		
 		objGraph = e.Graphics
 		
-		If Me.compteur = 0 Then
-			Me.compteur = Me.compteur + 1
-			
-			'------------------------------------------------------------
-			'-- Chargement des valeurs dans les variables de travail
-			'-- par rapport la taille du papier sous windows
-			'------------------------------------------------------------
-			
-			RatioHori = PictPapier.Width / Me.LargeurPapier
-			' These ratios scale hundredths of an inch to picture box pixels, separately on each
-			' axis.
-			RatioVert = PictPapier.Height / Me.HauteurPapier
-			LargeurEtq = Me.LargeurEtiquette * RatioHori
-			HauteurEtq = Me.HauteurEtiquette * RatioVert
-			PosdeHauteVariable = Me.MargeHauteChoisie * RatioVert
-			
-			'----------------------------
-			'-- Génération de l'aperçu
-			'----------------------------
-			nbLignes = Me.NbLignEtiq
-			Do While nbLignes <> 0
-				PositionGaucheZx = Me.MargeGaucheChoisie * RatioHori
-				For k = 1 To Me.NbColEtiq
-					objGraph.DrawRectangle(System.Drawing.Pens.Green, PositionGaucheZx, PosdeHauteVariable, LargeurEtq, HauteurEtq)
-					PositionGaucheZx = PositionGaucheZx + ((Me.LargeurEtiquette + Me.EspaceInterColonnes) * RatioHori)
-				Next k
-				PosdeHauteVariable = PosdeHauteVariable + ((Me.HauteurEtiquette + Me.EspaceInterLignes) * RatioVert)
-				' A local copy is decremented, so the field keeps its value for later paints.
-				nbLignes = nbLignes - 1
-			Loop 
-			objGraph.DrawLine(System.Drawing.Pens.Red, Me.MargeGaucheChoisie * RatioHori, 0.0!, Me.MargeGaucheChoisie * RatioHori, Me.HauteurPapier)
-			objGraph.DrawLine(System.Drawing.Pens.Red, 0.0!, Me.MargeHauteChoisie * RatioVert, Me.LargeurPapier, Me.MargeHauteChoisie * RatioVert)
-			Me.compteur = 0
-		End If
+		'------------------------------------------------------------
+		'-- Chargement des valeurs dans les variables de travail
+		'-- par rapport la taille du papier sous windows
+		'------------------------------------------------------------
+		
+		RatioHori = PictPapier.Width / Me.LargeurPapier
+		' These ratios scale hundredths of an inch to picture box pixels, separately on each
+		' axis.
+		RatioVert = PictPapier.Height / Me.HauteurPapier
+		LargeurEtq = Me.LargeurEtiquette * RatioHori
+		HauteurEtq = Me.HauteurEtiquette * RatioVert
+		PosdeHauteVariable = Me.MargeHauteChoisie * RatioVert
+		
+		'----------------------------
+		'-- Génération de l'aperçu
+		'----------------------------
+		nbLignes = Me.NbLignEtiq
+		Do While nbLignes <> 0
+			PositionGaucheZx = Me.MargeGaucheChoisie * RatioHori
+			For k = 1 To Me.NbColEtiq
+				objGraph.DrawRectangle(System.Drawing.Pens.Green, PositionGaucheZx, PosdeHauteVariable, LargeurEtq, HauteurEtq)
+				PositionGaucheZx = PositionGaucheZx + ((Me.LargeurEtiquette + Me.EspaceInterColonnes) * RatioHori)
+			Next k
+			PosdeHauteVariable = PosdeHauteVariable + ((Me.HauteurEtiquette + Me.EspaceInterLignes) * RatioVert)
+			' A local copy is decremented, so the field keeps its value for later paints.
+			nbLignes = nbLignes - 1
+		Loop 
+		objGraph.DrawLine(System.Drawing.Pens.Red, Me.MargeGaucheChoisie * RatioHori, 0.0!, Me.MargeGaucheChoisie * RatioHori, Me.HauteurPapier)
+		objGraph.DrawLine(System.Drawing.Pens.Red, 0.0!, Me.MargeHauteChoisie * RatioVert, Me.LargeurPapier, Me.MargeHauteChoisie * RatioVert)
 	End Sub
 End Class
