@@ -286,80 +286,80 @@ Friend Class FrmModCB
             RegModele = TxtCB1.Text
             NbLignes = TxtCB2.Text
             NbCol = TxtCB3.Text
-        MargeSup = TxtCB4.Text
-        Margegau = TxtCB5.Text
-        HEtiq = TxtCB6.Text
-        LargEtiq = TxtCB7.Text
-        EspVert = TxtCB8.Text
-        EspHz = TxtCB9.Text
-        HeightCB = TxtCB10.Text
-        ' The combo index is stored as is, so it depends on the order the items were added in
-        ' Load.
-        TypePap = CboPapier.SelectedIndex
-        If RdbOrient0.Checked Then OrientPap = 0 Else OrientPap = 1
+            MargeSup = TxtCB4.Text
+            Margegau = TxtCB5.Text
+            HEtiq = TxtCB6.Text
+            LargEtiq = TxtCB7.Text
+            EspVert = TxtCB8.Text
+            EspHz = TxtCB9.Text
+            HeightCB = TxtCB10.Text
+            ' The combo index is stored as is, so it depends on the order the items were added in
+            ' Load.
+            TypePap = CboPapier.SelectedIndex
+            If RdbOrient0.Checked Then OrientPap = 0 Else OrientPap = 1
 
-        ' An unchecked box stores 0 (hidden) whatever its position text holds. A checked box must
-        ' carry a numeric position.
-        If ChkVoir0.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            VoirPr = 0
-        Else
-            If Not IsNumeric(TxtPosition0.Text) Then
-                Obj_Res_Dranotra.Message(193, "")
-                Exit Sub
+            ' An unchecked box stores 0 (hidden) whatever its position text holds. A checked box must
+            ' carry a numeric position.
+            If ChkVoir0.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                VoirPr = 0
+            Else
+                If Not IsNumeric(TxtPosition0.Text) Then
+                    Obj_Res_Dranotra.Message(193, "")
+                    Exit Sub
 
+                End If
+                VoirPr = TxtPosition0.Text
             End If
-            VoirPr = TxtPosition0.Text
-        End If
-        If ChkVoir1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            VoirLbPr = 0
-        Else
-            If Not IsNumeric(TxtPosition1.Text) Then
-                Obj_Res_Dranotra.Message(193, "")
-                Exit Sub
+            If ChkVoir1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                VoirLbPr = 0
+            Else
+                If Not IsNumeric(TxtPosition1.Text) Then
+                    Obj_Res_Dranotra.Message(193, "")
+                    Exit Sub
 
+                End If
+                VoirLbPr = TxtPosition1.Text
             End If
-            VoirLbPr = TxtPosition1.Text
-        End If
-        If ChkVoir2.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            VoirID = 0
-        Else
-            If Not IsNumeric(TxtPosition2.Text) Then
-                Obj_Res_Dranotra.Message(193, "")
-                Exit Sub
+            If ChkVoir2.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                VoirID = 0
+            Else
+                If Not IsNumeric(TxtPosition2.Text) Then
+                    Obj_Res_Dranotra.Message(193, "")
+                    Exit Sub
 
+                End If
+                VoirID = TxtPosition2.Text
             End If
-            VoirID = TxtPosition2.Text
-        End If
-        If ChkVoir3.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            VoirDes = 0
-        Else
-            If Not IsNumeric(TxtPosition3.Text) Then
-                Obj_Res_Dranotra.Message(193, "")
-                Exit Sub
+            If ChkVoir3.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                VoirDes = 0
+            Else
+                If Not IsNumeric(TxtPosition3.Text) Then
+                    Obj_Res_Dranotra.Message(193, "")
+                    Exit Sub
 
+                End If
+                VoirDes = TxtPosition3.Text
             End If
-            VoirDes = TxtPosition3.Text
-        End If
-        If ChkVoir4.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            VoirIDLieu = 0
-        Else
-            If Not IsNumeric(TxtPosition4.Text) Then
-                Obj_Res_Dranotra.Message(193, "")
-                Exit Sub
+            If ChkVoir4.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                VoirIDLieu = 0
+            Else
+                If Not IsNumeric(TxtPosition4.Text) Then
+                    Obj_Res_Dranotra.Message(193, "")
+                    Exit Sub
 
+                End If
+                VoirIDLieu = TxtPosition4.Text
             End If
-            VoirIDLieu = TxtPosition4.Text
-        End If
-        If ChkVoir5.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            VoirAdr = 0
-        Else
-            If Not IsNumeric(TxtPosition5.Text) Then
-                Obj_Res_Dranotra.Message(193, "")
-                Exit Sub
+            If ChkVoir5.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                VoirAdr = 0
+            Else
+                If Not IsNumeric(TxtPosition5.Text) Then
+                    Obj_Res_Dranotra.Message(193, "")
+                    Exit Sub
 
+                End If
+                VoirAdr = TxtPosition5.Text
             End If
-            VoirAdr = TxtPosition5.Text
-        End If
         Catch ex As OverflowException
             Obj_Res_Dranotra.Message(193, "")
             Exit Sub
@@ -369,8 +369,8 @@ Friend Class FrmModCB
         Else
             Codif = 1
         End If
-        If CreerModifier = 0 Then
-            Try
+        Try
+            If CreerModifier = 0 Then
                 ' The insert has no column list, so the values must follow the table's column
                 ' order. That order is the same one the update below names, from id_modcb through
                 ' v_adr.
@@ -378,25 +378,20 @@ Friend Class FrmModCB
                     & OrientPap & "," & NbLignes & "," & NbCol & "," & FcNum(LargEtiq) & "," & FcNum(HEtiq) & "," & FcNum(MargeSup) & "," _
                     & FcNum(Margegau) & "," & FcNum(EspHz) & "," & FcNum(EspVert) & "," & FcNum(HeightCB) & "," & VoirPr & "," _
                     & VoirLbPr & "," & VoirID & "," & VoirDes & "," & VoirIDLieu & "," & VoirAdr & ")")
-            Catch ex As Exception
-                ' On failure the form stays in edit mode, so the user can correct the entry and
-                ' validate again.
-                Obj_Res_Dranotra.Message(375, ex.Message)
-                Exit Sub
-            End Try
-        Else
-            Try
-            ExecuteSQL("update mod_cb set id_modcb=" & FcStr(TxtCB0.Text) & ",rg_mod=" & RegModele & ",codif=" & Codif & ",t_pap=" _
-                & TypePap & ",o_pap=" & OrientPap & ",nblignes=" & NbLignes & ",nbcol=" & NbCol & ",larg_etiq=" & FcNum(LargEtiq) _
-                & ",ht_etiq=" & FcNum(HEtiq) & ",marge_sup=" & FcNum(MargeSup) & ",marge_gau=" & FcNum(Margegau) _
-                & ",esp_hz=" & FcNum(EspHz) & ",esp_vert=" & FcNum(EspVert) & ",ht_barres=" & FcNum(HeightCB) _
-                & ",v_barres=" & VoirPr & ",v_cbarres=" & VoirLbPr & ",v_id=" & VoirID _
-                & ",v_des=" & VoirDes & ",v_id_lieu=" & VoirIDLieu & ",v_adr=" & VoirAdr & " where id_modcb=" & FcStr(ModCBCourant))
-            Catch ex As Exception
-                Obj_Res_Dranotra.Message(375, ex.Message)
-                Exit Sub
-            End Try
-        End If
+            Else
+                ExecuteSQL("update mod_cb set id_modcb=" & FcStr(TxtCB0.Text) & ",rg_mod=" & RegModele & ",codif=" & Codif & ",t_pap=" _
+                    & TypePap & ",o_pap=" & OrientPap & ",nblignes=" & NbLignes & ",nbcol=" & NbCol & ",larg_etiq=" & FcNum(LargEtiq) _
+                    & ",ht_etiq=" & FcNum(HEtiq) & ",marge_sup=" & FcNum(MargeSup) & ",marge_gau=" & FcNum(Margegau) _
+                    & ",esp_hz=" & FcNum(EspHz) & ",esp_vert=" & FcNum(EspVert) & ",ht_barres=" & FcNum(HeightCB) _
+                    & ",v_barres=" & VoirPr & ",v_cbarres=" & VoirLbPr & ",v_id=" & VoirID _
+                    & ",v_des=" & VoirDes & ",v_id_lieu=" & VoirIDLieu & ",v_adr=" & VoirAdr & " where id_modcb=" & FcStr(ModCBCourant))
+            End If
+        Catch ex As Exception
+            ' On failure the form stays in edit mode, so the user can correct the entry and
+            ' validate again.
+            Obj_Res_Dranotra.Message(375, ex.Message)
+            Exit Sub
+        End Try
         ' The list is refreshed first, while the fields are still enabled. Then the form goes back
         ' to browse mode.
         RemplirLstvCB()
