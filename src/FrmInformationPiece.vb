@@ -108,14 +108,15 @@ Friend Class FrmInformationPiece
             ' owner below, the lookup is skipped when the record has no place.
             txtDetailLieu.Text = ""
             If txtLieu.Text <> "" Then
-            Call OuvrirDataSet("select * from lieux where codelieu=" & FcStr(txtLieu.Text), DsTemp)
-            If DsTemp.Tables(0).Rows.Count > 0 Then
-            txtDetailLieu.Text = AfficheStr(DsTemp.Tables(0).Rows(0).Item(2)) & vbCrLf & AfficheStr(DsTemp.Tables(0).Rows(0).Item(3)) & " " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(4) & vbCrLf & vbCrLf)
-            If IsDBNull(DsTemp.Tables(0).Rows(0).Item(6)) = False Then txtDetailLieu.Text = txtDetailLieu.Text & LireChaine(95) & " : " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(6))
+                Call OuvrirDataSet("select * from lieux where codelieu=" & FcStr(txtLieu.Text), DsTemp)
+                If DsTemp.Tables(0).Rows.Count > 0 Then
+                    txtDetailLieu.Text = AfficheStr(DsTemp.Tables(0).Rows(0).Item(2)) & vbCrLf & AfficheStr(DsTemp.Tables(0).Rows(0).Item(3)) & " " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(4) & vbCrLf & vbCrLf)
+                    If IsDBNull(DsTemp.Tables(0).Rows(0).Item(6)) = False Then txtDetailLieu.Text = txtDetailLieu.Text & LireChaine(95) & " : " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(6))
+                End If
+                DsTemp.Dispose()
             End If
-            DsTemp.Dispose()
-            End If
-            ' The owner lookup is skipped when the record has no owner id.
+            ' The owner box is emptied too; its lookup is skipped when the record has no owner id.
+            txtDetailProp.Text = ""
             If txtProp.Text <> "" Then
                 Call OuvrirDataSet("select * from proprietaires where idprop=" & FcStr(txtProp.Text), DsTemp)
                     txtDetailProp.Text = AfficheStr(DsTemp.Tables(0).Rows(0).Item(2))
@@ -124,8 +125,6 @@ Friend Class FrmInformationPiece
                     If IsDBNull(DsTemp.Tables(0).Rows(0).Item(8)) = False Then txtDetailProp.Text = txtDetailProp.Text & LireChaine(97) & " : " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(8)) & vbCrLf
                     If IsDBNull(DsTemp.Tables(0).Rows(0).Item(9)) = False Then txtDetailProp.Text = txtDetailProp.Text & LireChaine(95) & " : " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(9)) & vbCrLf
                     If IsDBNull(DsTemp.Tables(0).Rows(0).Item(10)) = False Then txtDetailProp.Text = txtDetailProp.Text & LireChaine(96) & " : " & AfficheStr(DsTemp.Tables(0).Rows(0).Item(10)) & vbCrLf
-            Else
-                txtDetailProp.Text = ""
             End If
             ' The grids are refreshed only when the piece exists.
             Call AfficheGrilles()
