@@ -305,6 +305,8 @@ LABEL_SUITE:
 		TRVDArbo.Enabled = True
 		NodeEnCours.EnsureVisible()
 		TRVDArbo.SelectedNode = NodeEnCours
+		' A renamed node is already selected, so AfterSelect does not run: the labels are shown here.
+		Call AfficheApresSelection(NodeEnCours)
 		TlbDElem.Items(2).Enabled = True
 		TlbDElem.Items(4).Enabled = True
 		TlbDElem.Items(6).Enabled = True

@@ -177,11 +177,17 @@ Public Class TestsParametres
         Dim fp As FrmPieces = Application.OpenForms.OfType(Of FrmPieces)().Last()
         fp._TlbPieces_Button1.PerformClick()
         Dim choix As New List(Of String)
-        For Each cle In {"K1P1/K2K1P1P02", "K1P2"}
+        ' La troisième fois, l'adresse choisie est renommée puis confirmée.
+        For Each cle In {"K1P1/K2K1P1P02", "K1P2", "K1P1/K2K1P1P02/p03"}
             Dim chemin = cle.Split("/"c)
             Repondre(Of FrmDArboElem)(Sub(f)
                                           Dim n = f.TRVDArbo.Nodes(chemin(0))
                                           f.TRVDArbo.SelectedNode = If(chemin.Length > 1, n.Nodes(chemin(1)), n)
+                                          If chemin.Length > 2 Then
+                                              f._TlbDElem_Button5.PerformClick()
+                                              f.TxtDElem0.Text = chemin(2)
+                                              f.CmdVA0.PerformClick()
+                                          End If
                                           f._TlbDElem_Button9.PerformClick()
                                       End Sub)
             fp.CmdMag.PerformClick()
@@ -191,7 +197,7 @@ Public Class TestsParametres
         fp.CmdVA1.PerformClick()
         fp.Close()
         ' Un magasin seul n'est pas un choix depuis les pièces ; après un choix, les fenêtres restent actives.
-        Assert.Equal({"P1/P02 True", "/ False"}, choix)
+        Assert.Equal({"P1/P02 True", "/ False", "P1/P03 True"}, choix)
         Assert.True(actives)
     End Sub
 
