@@ -99,8 +99,12 @@ Friend Class FrmCreaSortiePret
 
                 Case 0 'sortie du reste du pret avec la date entrée en DATE PRET DU
 
+                    ' Without a return date, message 26 is shown, as for the departure date in CmdVa0.
+                    If Not IsDate(TxtDateRetDem.Text) Then
+                        Obj_Res_Dranotra.Message(26, "")
+                        Exit Sub
+                    End If
                     vgDateDepMvt = Today
-                    ' CDate raises an exception if the return date box does not hold a date.
                     vgDateRetMvt = CDate(TxtDateRetDem.Text)
 
                     ' Only a result of 1 lets the departure go ahead.

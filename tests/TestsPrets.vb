@@ -306,7 +306,14 @@ Public Class TestsPrets
         PretEnBase("PL-A", "DUPONT", Today, Today.AddDays(2), 0, "P20")
         Dim g As FrmGestionPrets = Gestion("PL-A")
         Dim corrige As Date = CDate(AfficheDate(1, Now.AddHours(1)))
+        Dim sansRetour As Func(Of String) = Nothing
         Repondre(Of FrmCreaSortiePret)(Sub(f)
+                                           ' Sans date de retour, la sortie est refusée.
+                                           Dim retour As String = f.TxtDateRetDem.Text
+                                           f.TxtDateRetDem.Text = ""
+                                           sansRetour = MessageSuivant()
+                                           f._TlbFonctions_Button1.PerformClick()
+                                           f.TxtDateRetDem.Text = retour
                                            Repondre(Of FrmEditionAdrBS)(Sub(e) e.CmdVa0.PerformClick())
                                            f._TlbFonctions_Button1.PerformClick()
                                            Repondre(Of FrmEditionAdrBS)(Sub(e)
@@ -319,6 +326,7 @@ Public Class TestsPrets
                                        End Sub)
         g.C1FGLignes.Row = 1
         g._TlbFonctions_Button1.PerformClick()
+        Assert.Equal(LireChaine(26), sansRetour())
         Assert.Equal(1S, LireEtatPret("PL-A"))
         Assert.Equal(1S, Lire("select etatsys from pieces where id_piece='P20'"))
         Assert.Equal(1L, Lire("select count(*) from mvts_pieces where numpr='PL-A' and typemvt=1"))
