@@ -346,8 +346,8 @@ Friend Class FrmCBarres
         End If
 
 
-        ' Nothing is printed when PreparePapier returns False.
-        If PreparePapier(DsetTemp) = True Then
+        ' Nothing is printed when PreparePapier returns False or the grid has no rows.
+        If PreparePapier(DsetTemp) = True And C1FGPieces.Rows.Count > 1 Then
 
             'préparer le modèle d'impression CB
             ctlCB.Codification = DsetTemp.Tables(0).Rows(0).Item(2) 'Codification : 

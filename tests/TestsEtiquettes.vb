@@ -376,6 +376,12 @@ Public Class TestsEtiquettes
                                 g.Row = 1
                                 f.TlbFonctions.Items(4).PerformClick()
                                 restantes = String.Join("|", Enumerable.Range(1, g.Rows.Count - 1).Select(Function(r) CStr(g.Item(r, 0))))
+                                ' La grille vidée, l'impression n'a rien à lire ni à imprimer.
+                                While g.Rows.Count > 1
+                                    g.Row = 1
+                                    f.TlbFonctions.Items(4).PerformClick()
+                                End While
+                                Imprimer(f, "0")
                             End Sub)
         Assert.Equal("ETQ-P1|1000001|Perceuse|2|MAG1|A1|SALLE1|PROP1", ajoutee)
         Assert.Equal(LireChaine(289), message)
