@@ -22,8 +22,7 @@ Partial Friend Class FrmAdminBDD
             ComDialogOpen.Title = LireChaine(11)
             ComDialogOpen.Filter = "Fichiers Access (*.accdb)|*.accdb|Tous les fichiers (*.*)|*.*"
             ComDialogOpen.FilterIndex = 1
-            ComDialogOpen.ShowDialog()
-            TxtBdd0.Text = ComDialogOpen.FileName
+            If ComDialogOpen.ShowDialog() = DialogResult.OK Then TxtBdd0.Text = ComDialogOpen.FileName
         Catch
         End Try
     End Sub

@@ -27,7 +27,8 @@ Public Class TestsAdministration
         Dim ini As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dranotra.ini")
         Dim ancien As String = File.ReadAllText(ini)
         Dim globales() As String = {vgNomBdD, vgNomServeur, vgUserBdD, vgPasswBdD}
-        Dim serveurVu As String = Nothing
+        Dim typeBase As Short = TypeBaseDeDonnees
+        Dim serveurVu As String = Nothing, cheminGarde As String = Nothing
         Try
             Lancer(Of FrmAdminBDD)(Principale, "A0", Sub(f)
                                              serveurVu = f.TxtBdd1.Text
@@ -48,7 +49,17 @@ Public Class TestsAdministration
             suivante.Close()
             Assert.Equal({"dranotra2", "localhost:3399", "gestion", "secret"}, {vgNomBdD, vgNomServeur, vgUserBdD, vgPasswBdD})
             Assert.Contains("TYPEBDD = 2" & vbCrLf & "NOMBDD = dranotra2" & vbCrLf, File.ReadAllText(ini))
+            ' Une base fichier (type 0) se choisit par le bouton de parcours ; l'annuler garde le chemin.
+            TypeBaseDeDonnees = 0
+            Lancer(Of FrmAdminBDD)(Principale, "A0", Sub(f)
+                                             f._TlbDElem_Button1.PerformClick()
+                                             RepondreA("DialogForm", Sub(d) d.Close())
+                                             f.CmdBdd.PerformClick()
+                                             cheminGarde = f.TxtBdd0.Text
+                                         End Sub)
+            Assert.Equal("dranotra2", cheminGarde)
         Finally
+            TypeBaseDeDonnees = typeBase
             File.WriteAllText(ini, ancien)
             File.Delete(Path.ChangeExtension(ini, ".old"))
             vgNomBdD = globales(0) : vgNomServeur = globales(1) : vgUserBdD = globales(2) : vgPasswBdD = globales(3)
