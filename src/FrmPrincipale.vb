@@ -47,10 +47,10 @@ Friend Class FrmPrincipale
                 vgstrConnexionBdd = vgstrConnexionBdd & ";Jet OLEDB"
                 vgstrConnexionBdd = vgstrConnexionBdd & ":Database P"
                 vgstrConnexionBdd = vgstrConnexionBdd & "as"
-                MdPStr2 = MdPStr2 & MdPStr3
+                MdPStr3 = MdPStr2 & MdPStr3
                 vgstrConnexionBdd = vgstrConnexionBdd & "swo" & "rd="
-                vgstrConnexionBdd = vgstrConnexionBdd & MdPStr1 & " " & MdPStr2 & MdPStr4
-                ObjImpression.Password = MdPStr1 & " " & MdPStr2 & MdPStr4
+                vgstrConnexionBdd = vgstrConnexionBdd & MdPStr1 & " " & MdPStr3 & MdPStr4
+                ObjImpression.Password = MdPStr1 & " " & MdPStr3 & MdPStr4
             Case -1
                 ObjImpression.CodeService = 4
                 If vgNomBdD.Length > 9 Then
@@ -67,10 +67,10 @@ Friend Class FrmPrincipale
                 vgstrConnexionBdd = vgstrConnexionBdd & ";Jet OLEDB"
                 vgstrConnexionBdd = vgstrConnexionBdd & ":Database P"
                 vgstrConnexionBdd = vgstrConnexionBdd & "as"
-                MdPStr2 = MdPStr2 & MdPStr3
+                MdPStr3 = MdPStr2 & MdPStr3
                 vgstrConnexionBdd = vgstrConnexionBdd & "swo" & "rd="
-                vgstrConnexionBdd = vgstrConnexionBdd & MdPStr1 & " " & MdPStr2 & MdPStr4
-                ObjImpression.Password = MdPStr1 & " " & MdPStr2 & MdPStr4
+                vgstrConnexionBdd = vgstrConnexionBdd & MdPStr1 & " " & MdPStr3 & MdPStr4
+                ObjImpression.Password = MdPStr1 & " " & MdPStr3 & MdPStr4
             Case 0
                 StrConnexion = "<ACCESS_DB_PASSWORD>"
                 ObjImpression.CodeService = 3
